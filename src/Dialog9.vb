@@ -519,4 +519,95 @@ System.Text.Encoding.GetEncoding("Shift_JIS"))
 
     End Sub
 
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+
+        '設定の保存（Form17 が My.Settings から読む項目）
+        My.Settings.pprintername = TextBox20.Text
+        My.Settings.pprname = TextBox17.Text
+        If ComboBox2.SelectedIndex >= 0 Then
+            My.Settings.Mscreen = ComboBox2.SelectedIndex
+            Screen1 = CType(ComboBox2.SelectedItem, Screen)
+        End If
+        My.Settings.FRONTIAID = NumericUpDown2.Value
+        My.Settings.tenmei1 = TextBox14.Text
+        My.Settings.tantousha1 = TextBox15.Text
+        My.Settings.denwabangou1 = TextBox16.Text
+        My.Settings.kokyakuID = TextBox13.Text
+        My.Settings.kobetsukakaku1 = TextBox22.Text
+        My.Settings.d9ch19 = CheckBox19.Checked
+        My.Settings.cdkakiko = CheckBox8.Checked
+        My.Settings.d9ch9 = CheckBox9.Checked
+        My.Settings.d9ch10 = CheckBox10.Checked
+        My.Settings.d9t10a = TextBox10.Text
+        My.Settings.D9T11 = TextBox11.Text
+        My.Settings.gaichusoku = CheckBox12.Checked
+        My.Settings.gaichusize = CheckBox13.Checked
+        My.Settings.d9ch14 = CheckBox14.Checked
+        My.Settings.d9ch15 = CheckBox15.Checked
+        My.Settings.d9ch16 = CheckBox16.Checked
+        My.Settings.d9ch17 = CheckBox17.Checked
+        My.Settings.d9ch18 = CheckBox18.Checked
+        My.Settings.d9tb18 = TextBox18.Text
+        My.Settings.Save()
+
+        '店舗情報ファイル（tenpojoho.ini の1行目、コントロールのない項目はそのまま）
+        Dim tpfile As String = "c:\flinkneo\tenpojoho.ini"
+        Dim sjis As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
+        Dim lines() As String = {""}
+        Dim str11() As String = Nothing
+        If System.IO.File.Exists(tpfile) Then
+            lines = System.IO.File.ReadAllLines(tpfile, sjis)
+            If lines.Length = 0 Then
+                lines = New String() {""}
+            End If
+            Dim fs As New Microsoft.VisualBasic.FileIO.TextFieldParser(New System.IO.StringReader(lines(0)))
+            fs.TextFieldType = Microsoft.VisualBasic.FileIO.FieldType.Delimited
+            fs.SetDelimiters(",")
+            str11 = fs.ReadFields()
+            fs.Dispose()
+        End If
+        Dim shinki As Boolean = (str11 Is Nothing)
+        If shinki OrElse str11.Length < 25 Then
+            ReDim Preserve str11(24)
+        End If
+        If shinki Then
+            str11(0) = "True"
+            str11(3) = tempoID
+            str11(4) = tempoPASS
+            str11(5) = netspeed.ToString
+        End If
+        str11(1) = TextBox1.Text
+        str11(2) = TextBox2.Text
+        str11(6) = CheckBox2.Checked.ToString
+        str11(7) = NumericUpDown1.Value.ToString
+        str11(8) = RichTextBox1.Text.Replace(vbCrLf, "\n").Replace(vbCr, "\n").Replace(vbLf, "\n")
+        str11(10) = CheckBox3.Checked.ToString
+        str11(11) = TextBox3.Text
+        str11(12) = TextBox5.Text
+        str11(13) = CheckBox4.Checked.ToString
+        str11(14) = TextBox6.Text
+        str11(15) = CheckBox5.Checked.ToString
+        str11(20) = CheckBox6.Checked.ToString
+        str11(22) = TrackBar1.Value.ToString
+        str11(24) = CheckBox7.Checked.ToString
+        For i As Integer = 0 To str11.Length - 1
+            If str11(i) Is Nothing Then
+                str11(i) = ""
+            End If
+            If str11(i).Contains(",") Or str11(i).Contains("""") Then
+                str11(i) = """" & str11(i).Replace("""", """""") & """"
+            End If
+        Next
+        lines(0) = String.Join(",", str11)
+        System.IO.File.WriteAllLines(tpfile, lines, sjis)
+
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
 End Class

@@ -251,20 +251,18 @@ Friend Class Form2
             ' no-change line.
             Dim perrr As Boolean = True
 
-            ' Tiers are tested from the TextBox3 threshold down to TextBox1, each a strict lower
+            ' Tiers are tested from the TextBox4 threshold down to TextBox1, each a strict lower
             ' bound. A yen amount in the tier's text box overrides its percent. Example:
             ' TextBox3=3000, total 3500, TextBox8 empty, NumericUpDown4=10 gives a 10％ coupon.
             ' With no match w stays 0 and nothing prints.
             Dim w As Integer = 0
             If Dialog13.CheckBox2.Checked = True Then
                 If Val(Dialog13.TextBox4.Text) < goukey Then
-                    If Dialog13.TextBox9.Text <> "" Then
+                    If Dialog13.TextBox9.Text = "" Then
                         w = Dialog13.NumericUpDown5.Value
-                        Exit Sub
                     Else
                         w = Val(Dialog13.TextBox9.Text)
                         perrr = False
-                        Exit Sub
                     End If
                 ElseIf Val(Dialog13.TextBox3.Text) < goukey Then
                     If Dialog13.TextBox8.Text = "" Then

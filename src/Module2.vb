@@ -108,7 +108,7 @@ Module Module2
                 If (cdmaisu * 650 + 650) < kazu Then
                     cdmaisu += 1
                 End If
-                cdkin = (Val(Dialog7_0.TextBox26.Text)) * (cdmaisu)
+                cdkin = (Val(Dialog7_2.TextBox26.Text)) * (cdmaisu)
                 Dialog4_2.DataGridView2.Rows.Add("＋ＣＤ：" & cdmaisu.ToString & "枚×" & cdtank(1).ToString & " 円", (cdkin).ToString & " 円")
             End If
 
@@ -168,10 +168,11 @@ Module Module2
                 ii2 = i2
             End If
             ' kihon row 0 holds thresholds and row 1 holds charges. The last column whose
-            ' threshold the print total strictly exceeds wins, so the columns must be in ascending
-            ' threshold order. A total equal to a threshold does not reach that tier.
+            ' threshold ii2 (the print total, or the print count when not amount-based) strictly
+            ' exceeds wins, so the columns must be in ascending threshold order. A total equal to a
+            ' threshold does not reach that tier.
             For ii = 0 To UBound(kihon, 2)
-                If sougaku > kihon(0, ii) Then
+                If ii2 > kihon(0, ii) Then
                     kihonkin = kihon(1, ii)
                 End If
             Next
@@ -217,7 +218,7 @@ Module Module2
             End If
         End If
         '消費税と合計の計算
-        shouhizei = (sougaku * shouhizeiritsu * 0.01)
+        shouhizei = ((sougaku - warigaku) * shouhizeiritsu * 0.01)
         If shouhizeiritsu > 0 Then
             Dialog4_2.DataGridView3.Rows.Add("消費税", shouhizei.ToString & " 円")
         End If

@@ -744,6 +744,8 @@ ek1:
             Form1.prboo = str11(0)
             Form1.prmise = str11(1)
             Form1.pritel = str11(2)
+            Dialog9.TextBox1.Text = str11(1)
+            Dialog9.TextBox2.Text = str11(2)
             If str11.Length > 6 Then
                 Dialog9.CheckBox2.Checked = str11(6)
             End If
@@ -910,6 +912,17 @@ ek1:
 
         End If
         '（丸５）
+
+        'デジカメ基本料金読み込み
+        If System.IO.File.Exists("C:\flinkneo\tanka5.csv") Then
+            Dim lines() As String = System.IO.File.ReadAllLines("C:\flinkneo\tanka5.csv", System.Text.Encoding.GetEncoding("Shift_JIS"))
+            Dialog7_2.CheckBox1.Checked = (lines(0) = "True")
+            ReDim kihon(1, Math.Max(lines.Length - 2, 0))
+            For at1 = 1 To lines.Length - 1
+                kihon(0, at1 - 1) = Val(lines(at1).Split(",")(0))
+                kihon(1, at1 - 1) = Val(lines(at1).Split(",")(1))
+            Next
+        End If
 
         serverftp = "http://www.printserver.example/site2/"
         serverftp2 = "ftp://printserver.example/www/site2/"

@@ -1,0 +1,3 @@
+Public Class Dialog8
+
+End Class

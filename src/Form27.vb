@@ -1,0 +1,2 @@
+Public Class Form27
+End Class

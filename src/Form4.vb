@@ -1,0 +1,5 @@
+Public Class Form4
+
+    Public custele As String
+
+End Class

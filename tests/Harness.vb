@@ -1,0 +1,94 @@
+' Test harness. The program keeps its default form instances per thread, so every test body runs
+' on one long-lived UI thread (Ui.Run). The message boxes and modal dialogs the program opens are
+' answered there, in order, by the handlers a test queues (Ui.Answer, Ui.OnDialog); their texts
+' are kept in Ui.Seen. A modal window nobody expected is cancelled after a few seconds and noted
+' in Ui.Unexpected.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Module Ui
+    Private ReadOnly work As New System.Collections.Concurrent.BlockingCollection(Of Action)
+    Private uiThread As Threading.Thread
+    Private ReadOnly handlers As New Queue(Of Func(Of Form, Boolean))
+    Private waited As Integer
+    Private lastBox As Form
+    Public ReadOnly Seen As New List(Of String)
+    Public ReadOnly Unexpected As New List(Of String)
+
+    ''' <summary>Runs body on the UI thread and rethrows what it throws.</summary>
+    Public Sub Run(body As Action)
+        If uiThread Is Nothing Then
+            uiThread = New Threading.Thread(AddressOf Pump)
+            uiThread.SetApartmentState(Threading.ApartmentState.STA)
+            uiThread.IsBackground = True
+            uiThread.Start()
+        End If
+        Dim done As New Threading.ManualResetEventSlim()
+        Dim failure As Exception = Nothing
+        work.Add(Sub()
+                     Try
+                         handlers.Clear() : Seen.Clear() : Unexpected.Clear()
+                         body()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         done.Set()
+                     End Try
+                 End Sub)
+        If Not done.Wait(TimeSpan.FromMinutes(5)) Then Throw New TimeoutException("UI thread busy")
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ''' <summary>Answers the next message box with result.</summary>
+    Public Sub Answer(result As DialogResult)
+        handlers.Enqueue(Function(f)
+                             If Not IsMessageBox(f) Then Return False
+                             f.DialogResult = result
+                             Return True
+                         End Function)
+    End Sub
+
+    ''' <summary>Hands the next modal T to act (which closes it, e.g. with PerformClick).</summary>
+    Public Sub OnDialog(Of T As Form)(act As Action(Of T))
+        handlers.Enqueue(Function(f)
+                             If Not TypeOf f Is T Then Return False
+                             act(DirectCast(f, T))
+                             Return True
+                         End Function)
+    End Sub
+
+    Private Function IsMessageBox(f As Form) As Boolean
+        Return f.GetType().Name = "MessageBoxForm"
+    End Function
+
+    Private Sub Pump()
+        Dim timer As New Windows.Forms.Timer With {.Interval = 100}
+        AddHandler timer.Tick, AddressOf Tick
+        timer.Start()
+        For Each a In work.GetConsumingEnumerable()
+            a()
+        Next
+    End Sub
+
+    Private Sub Tick(sender As Object, e As EventArgs)
+        Dim top As Form = Nothing
+        For Each f As Form In System.Windows.Forms.Application.OpenForms
+            If f.Modal AndAlso f.Visible Then top = f
+        Next
+        If top Is Nothing Then waited = 0 : Return
+        If IsMessageBox(top) AndAlso top IsNot lastBox Then
+            lastBox = top
+            Seen.Add(CStr(top.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(top)))
+        End If
+        If handlers.Count > 0 AndAlso handlers.Peek()(top) Then
+            handlers.Dequeue()
+            waited = 0
+        Else
+            waited += 1
+            If waited > 30 Then
+                Unexpected.Add(top.GetType().Name & ": " & top.Text & " " & String.Join("|", Seen))
+                top.DialogResult = DialogResult.Cancel
+                waited = 0
+            End If
+        End If
+    End Sub
+End Module
