@@ -17,6 +17,7 @@ for f in "$TOP"/src/flinkneo/*; do
 done
 cp "$TOP/stubs/bin/explorer.exe" "$WINROOT/c/windows/explorer.exe"
 export WINROOT PATH="$TOP/stubs/bin:$PATH"
+mkdir -p "$HOME/Desktop"
 
 # The lab's host names point at this machine.
 for h in www.printserver.example printserver.example www.photolab.example photoserver.example; do
@@ -29,12 +30,13 @@ if [ ! -d "$LABROOT/www" ]; then
     mkdir -p "$LABROOT"
     cp -r "$TOP/stubs/labserver/seed/." "$LABROOT/"
 fi
-if [ -f /tmp/calbevo-labserver.pid ]; then
-    $SUDO kill "$(cat /tmp/calbevo-labserver.pid)" 2>/dev/null || true
+LABPID=${LABPID:-/tmp/calbevo-labserver.pid}
+if [ -f "$LABPID" ]; then
+    $SUDO kill "$(cat "$LABPID")" 2>/dev/null || true
     sleep 1
 fi
 $SUDO /usr/bin/python3 "$TOP/stubs/labserver/labserver.py" --root "$LABROOT" > "$LABROOT.log" 2>&1 &
-echo $! > /tmp/calbevo-labserver.pid
+echo $! > "$LABPID"
 for i in $(seq 50); do
     curl -s -o /dev/null http://www.printserver.example/site2/appli/upgrade.ini && break
     sleep 0.2
@@ -54,8 +56,9 @@ export FONTCONFIG_FILE="$TOP/scripts/fonts.conf"
 export LANG=ja_JP.UTF-8
 
 if [ -z "$DISPLAY" ]; then
-    Xvfb :97 -screen 0 1280x1024x24 >/dev/null 2>&1 &
-    export DISPLAY=:97
-    sleep 1
+    Xvfb -displayfd 3 -screen 0 1280x1024x24 3>"$WINROOT/.display" >/dev/null 2>&1 &
+    XVFB_PID=$!
+    for i in $(seq 50); do [ -s "$WINROOT/.display" ] && break; sleep 0.1; done
+    export DISPLAY=:$(cat "$WINROOT/.display")
 fi
 set +e

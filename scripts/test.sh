@@ -10,6 +10,9 @@ LABROOT=$T/lab
 unset DISPLAY
 . "$TOP/scripts/setup.sh"
 export HOME=$T/home LABROOT
-mkdir -p "$HOME"
+mkdir -p "$HOME/Desktop"
 cd "$T" && LD_PRELOAD="$TOP/build/winpath.so" mono "$RUNNER" \
     "$TOP/tests/bin/Release/net48/calbevo.Tests.dll" -parallel none -noshadow "$@"
+rc=$?
+$SUDO kill "$(cat "$LABPID")" $XVFB_PID 2>/dev/null
+exit $rc

@@ -193,7 +193,6 @@ Partial Class Dialog5_A
         Me.NumericUpDown1.Name = "NumericUpDown1"
         Me.NumericUpDown1.Size = New System.Drawing.Size(50, 19)
         Me.NumericUpDown1.TabIndex = 10
-        Me.NumericUpDown1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'OK_Button
         '

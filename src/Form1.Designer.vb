@@ -198,7 +198,6 @@ Partial Class Form1
         '
         'Yomichu1
         '
-        Me.Yomichu1.AutoSize = False
         Me.Yomichu1.ForeColor = System.Drawing.Color.Red
         Me.Yomichu1.Location = New System.Drawing.Point(140, 3)
         Me.Yomichu1.Name = "Yomichu1"
@@ -209,7 +208,6 @@ Partial Class Form1
         '
         'Label1
         '
-        Me.Label1.AutoSize = False
         Me.Label1.Location = New System.Drawing.Point(3, 3)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(136, 14)
@@ -227,7 +225,6 @@ Partial Class Form1
         '
         'Label11
         '
-        Me.Label11.AutoSize = False
         Me.Label11.Location = New System.Drawing.Point(3, 151)
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(120, 14)
@@ -235,7 +232,6 @@ Partial Class Form1
         '
         'Label37
         '
-        Me.Label37.AutoSize = False
         Me.Label37.ForeColor = System.Drawing.Color.Red
         Me.Label37.Location = New System.Drawing.Point(126, 151)
         Me.Label37.Name = "Label37"
@@ -246,7 +242,6 @@ Partial Class Form1
         '
         'Label101
         '
-        Me.Label101.AutoSize = False
         Me.Label101.ForeColor = System.Drawing.Color.Blue
         Me.Label101.Location = New System.Drawing.Point(126, 171)
         Me.Label101.Name = "Label101"
@@ -331,7 +326,6 @@ Partial Class Form1
         '
         'Yomichu2
         '
-        Me.Yomichu2.AutoSize = False
         Me.Yomichu2.ForeColor = System.Drawing.Color.Red
         Me.Yomichu2.Location = New System.Drawing.Point(140, 3)
         Me.Yomichu2.Name = "Yomichu2"
@@ -342,7 +336,6 @@ Partial Class Form1
         '
         'Label2
         '
-        Me.Label2.AutoSize = False
         Me.Label2.Location = New System.Drawing.Point(3, 3)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(136, 14)
@@ -360,7 +353,6 @@ Partial Class Form1
         '
         'Label12
         '
-        Me.Label12.AutoSize = False
         Me.Label12.Location = New System.Drawing.Point(3, 151)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(120, 14)
@@ -368,7 +360,6 @@ Partial Class Form1
         '
         'Label38
         '
-        Me.Label38.AutoSize = False
         Me.Label38.ForeColor = System.Drawing.Color.Red
         Me.Label38.Location = New System.Drawing.Point(126, 151)
         Me.Label38.Name = "Label38"
@@ -379,7 +370,6 @@ Partial Class Form1
         '
         'Label102
         '
-        Me.Label102.AutoSize = False
         Me.Label102.ForeColor = System.Drawing.Color.Blue
         Me.Label102.Location = New System.Drawing.Point(126, 171)
         Me.Label102.Name = "Label102"
@@ -464,7 +454,6 @@ Partial Class Form1
         '
         'Yomichu3
         '
-        Me.Yomichu3.AutoSize = False
         Me.Yomichu3.ForeColor = System.Drawing.Color.Red
         Me.Yomichu3.Location = New System.Drawing.Point(140, 3)
         Me.Yomichu3.Name = "Yomichu3"
@@ -475,7 +464,6 @@ Partial Class Form1
         '
         'Label3
         '
-        Me.Label3.AutoSize = False
         Me.Label3.Location = New System.Drawing.Point(3, 3)
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(136, 14)
@@ -493,7 +481,6 @@ Partial Class Form1
         '
         'Label13
         '
-        Me.Label13.AutoSize = False
         Me.Label13.Location = New System.Drawing.Point(3, 151)
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(120, 14)
@@ -501,7 +488,6 @@ Partial Class Form1
         '
         'Label39
         '
-        Me.Label39.AutoSize = False
         Me.Label39.ForeColor = System.Drawing.Color.Red
         Me.Label39.Location = New System.Drawing.Point(126, 151)
         Me.Label39.Name = "Label39"
@@ -512,7 +498,6 @@ Partial Class Form1
         '
         'Label103
         '
-        Me.Label103.AutoSize = False
         Me.Label103.ForeColor = System.Drawing.Color.Blue
         Me.Label103.Location = New System.Drawing.Point(126, 171)
         Me.Label103.Name = "Label103"
@@ -597,7 +582,6 @@ Partial Class Form1
         '
         'Yomichu4
         '
-        Me.Yomichu4.AutoSize = False
         Me.Yomichu4.ForeColor = System.Drawing.Color.Red
         Me.Yomichu4.Location = New System.Drawing.Point(140, 3)
         Me.Yomichu4.Name = "Yomichu4"
@@ -608,7 +592,6 @@ Partial Class Form1
         '
         'Label4
         '
-        Me.Label4.AutoSize = False
         Me.Label4.Location = New System.Drawing.Point(3, 3)
         Me.Label4.Name = "Label4"
         Me.Label4.Size = New System.Drawing.Size(136, 14)
@@ -626,7 +609,6 @@ Partial Class Form1
         '
         'Label14
         '
-        Me.Label14.AutoSize = False
         Me.Label14.Location = New System.Drawing.Point(3, 151)
         Me.Label14.Name = "Label14"
         Me.Label14.Size = New System.Drawing.Size(120, 14)
@@ -634,7 +616,6 @@ Partial Class Form1
         '
         'Label40
         '
-        Me.Label40.AutoSize = False
         Me.Label40.ForeColor = System.Drawing.Color.Red
         Me.Label40.Location = New System.Drawing.Point(126, 151)
         Me.Label40.Name = "Label40"
@@ -645,7 +626,6 @@ Partial Class Form1
         '
         'Label104
         '
-        Me.Label104.AutoSize = False
         Me.Label104.ForeColor = System.Drawing.Color.Blue
         Me.Label104.Location = New System.Drawing.Point(126, 171)
         Me.Label104.Name = "Label104"
@@ -730,7 +710,6 @@ Partial Class Form1
         '
         'Yomichu5
         '
-        Me.Yomichu5.AutoSize = False
         Me.Yomichu5.ForeColor = System.Drawing.Color.Red
         Me.Yomichu5.Location = New System.Drawing.Point(140, 3)
         Me.Yomichu5.Name = "Yomichu5"
@@ -741,7 +720,6 @@ Partial Class Form1
         '
         'Label5
         '
-        Me.Label5.AutoSize = False
         Me.Label5.Location = New System.Drawing.Point(3, 3)
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(136, 14)
@@ -759,7 +737,6 @@ Partial Class Form1
         '
         'Label15
         '
-        Me.Label15.AutoSize = False
         Me.Label15.Location = New System.Drawing.Point(3, 151)
         Me.Label15.Name = "Label15"
         Me.Label15.Size = New System.Drawing.Size(120, 14)
@@ -767,7 +744,6 @@ Partial Class Form1
         '
         'Label41
         '
-        Me.Label41.AutoSize = False
         Me.Label41.ForeColor = System.Drawing.Color.Red
         Me.Label41.Location = New System.Drawing.Point(126, 151)
         Me.Label41.Name = "Label41"
@@ -778,7 +754,6 @@ Partial Class Form1
         '
         'Label105
         '
-        Me.Label105.AutoSize = False
         Me.Label105.ForeColor = System.Drawing.Color.Blue
         Me.Label105.Location = New System.Drawing.Point(126, 171)
         Me.Label105.Name = "Label105"
@@ -863,7 +838,6 @@ Partial Class Form1
         '
         'Yomichu6
         '
-        Me.Yomichu6.AutoSize = False
         Me.Yomichu6.ForeColor = System.Drawing.Color.Red
         Me.Yomichu6.Location = New System.Drawing.Point(140, 3)
         Me.Yomichu6.Name = "Yomichu6"
@@ -874,7 +848,6 @@ Partial Class Form1
         '
         'Label6
         '
-        Me.Label6.AutoSize = False
         Me.Label6.Location = New System.Drawing.Point(3, 3)
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(136, 14)
@@ -892,7 +865,6 @@ Partial Class Form1
         '
         'Label16
         '
-        Me.Label16.AutoSize = False
         Me.Label16.Location = New System.Drawing.Point(3, 151)
         Me.Label16.Name = "Label16"
         Me.Label16.Size = New System.Drawing.Size(120, 14)
@@ -900,7 +872,6 @@ Partial Class Form1
         '
         'Label42
         '
-        Me.Label42.AutoSize = False
         Me.Label42.ForeColor = System.Drawing.Color.Red
         Me.Label42.Location = New System.Drawing.Point(126, 151)
         Me.Label42.Name = "Label42"
@@ -911,7 +882,6 @@ Partial Class Form1
         '
         'Label106
         '
-        Me.Label106.AutoSize = False
         Me.Label106.ForeColor = System.Drawing.Color.Blue
         Me.Label106.Location = New System.Drawing.Point(126, 171)
         Me.Label106.Name = "Label106"
@@ -996,7 +966,6 @@ Partial Class Form1
         '
         'Yomichu7
         '
-        Me.Yomichu7.AutoSize = False
         Me.Yomichu7.ForeColor = System.Drawing.Color.Red
         Me.Yomichu7.Location = New System.Drawing.Point(140, 3)
         Me.Yomichu7.Name = "Yomichu7"
@@ -1007,7 +976,6 @@ Partial Class Form1
         '
         'Label7
         '
-        Me.Label7.AutoSize = False
         Me.Label7.Location = New System.Drawing.Point(3, 3)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(136, 14)
@@ -1025,7 +993,6 @@ Partial Class Form1
         '
         'Label17
         '
-        Me.Label17.AutoSize = False
         Me.Label17.Location = New System.Drawing.Point(3, 151)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 14)
@@ -1033,7 +1000,6 @@ Partial Class Form1
         '
         'Label43
         '
-        Me.Label43.AutoSize = False
         Me.Label43.ForeColor = System.Drawing.Color.Red
         Me.Label43.Location = New System.Drawing.Point(126, 151)
         Me.Label43.Name = "Label43"
@@ -1044,7 +1010,6 @@ Partial Class Form1
         '
         'Label107
         '
-        Me.Label107.AutoSize = False
         Me.Label107.ForeColor = System.Drawing.Color.Blue
         Me.Label107.Location = New System.Drawing.Point(126, 171)
         Me.Label107.Name = "Label107"
@@ -1129,7 +1094,6 @@ Partial Class Form1
         '
         'Yomichu8
         '
-        Me.Yomichu8.AutoSize = False
         Me.Yomichu8.ForeColor = System.Drawing.Color.Red
         Me.Yomichu8.Location = New System.Drawing.Point(140, 3)
         Me.Yomichu8.Name = "Yomichu8"
@@ -1140,7 +1104,6 @@ Partial Class Form1
         '
         'Label8
         '
-        Me.Label8.AutoSize = False
         Me.Label8.Location = New System.Drawing.Point(3, 3)
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(136, 14)
@@ -1158,7 +1121,6 @@ Partial Class Form1
         '
         'Label18
         '
-        Me.Label18.AutoSize = False
         Me.Label18.Location = New System.Drawing.Point(3, 151)
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(120, 14)
@@ -1166,7 +1128,6 @@ Partial Class Form1
         '
         'Label44
         '
-        Me.Label44.AutoSize = False
         Me.Label44.ForeColor = System.Drawing.Color.Red
         Me.Label44.Location = New System.Drawing.Point(126, 151)
         Me.Label44.Name = "Label44"
@@ -1177,7 +1138,6 @@ Partial Class Form1
         '
         'Label108
         '
-        Me.Label108.AutoSize = False
         Me.Label108.ForeColor = System.Drawing.Color.Blue
         Me.Label108.Location = New System.Drawing.Point(126, 171)
         Me.Label108.Name = "Label108"
@@ -1262,7 +1222,6 @@ Partial Class Form1
         '
         'Yomichu9
         '
-        Me.Yomichu9.AutoSize = False
         Me.Yomichu9.ForeColor = System.Drawing.Color.Red
         Me.Yomichu9.Location = New System.Drawing.Point(140, 3)
         Me.Yomichu9.Name = "Yomichu9"
@@ -1273,7 +1232,6 @@ Partial Class Form1
         '
         'Label9
         '
-        Me.Label9.AutoSize = False
         Me.Label9.Location = New System.Drawing.Point(3, 3)
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(136, 14)
@@ -1291,7 +1249,6 @@ Partial Class Form1
         '
         'Label19
         '
-        Me.Label19.AutoSize = False
         Me.Label19.Location = New System.Drawing.Point(3, 151)
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(120, 14)
@@ -1299,7 +1256,6 @@ Partial Class Form1
         '
         'Label45
         '
-        Me.Label45.AutoSize = False
         Me.Label45.ForeColor = System.Drawing.Color.Red
         Me.Label45.Location = New System.Drawing.Point(126, 151)
         Me.Label45.Name = "Label45"
@@ -1310,7 +1266,6 @@ Partial Class Form1
         '
         'Label109
         '
-        Me.Label109.AutoSize = False
         Me.Label109.ForeColor = System.Drawing.Color.Blue
         Me.Label109.Location = New System.Drawing.Point(126, 171)
         Me.Label109.Name = "Label109"
@@ -1395,7 +1350,6 @@ Partial Class Form1
         '
         'Yomichu10
         '
-        Me.Yomichu10.AutoSize = False
         Me.Yomichu10.ForeColor = System.Drawing.Color.Red
         Me.Yomichu10.Location = New System.Drawing.Point(140, 3)
         Me.Yomichu10.Name = "Yomichu10"
@@ -1406,7 +1360,6 @@ Partial Class Form1
         '
         'Label10
         '
-        Me.Label10.AutoSize = False
         Me.Label10.Location = New System.Drawing.Point(3, 3)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(136, 14)
@@ -1424,7 +1377,6 @@ Partial Class Form1
         '
         'Label20
         '
-        Me.Label20.AutoSize = False
         Me.Label20.Location = New System.Drawing.Point(3, 151)
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(120, 14)
@@ -1432,7 +1384,6 @@ Partial Class Form1
         '
         'Label46
         '
-        Me.Label46.AutoSize = False
         Me.Label46.ForeColor = System.Drawing.Color.Red
         Me.Label46.Location = New System.Drawing.Point(126, 151)
         Me.Label46.Name = "Label46"
@@ -1443,7 +1394,6 @@ Partial Class Form1
         '
         'Label110
         '
-        Me.Label110.AutoSize = False
         Me.Label110.ForeColor = System.Drawing.Color.Blue
         Me.Label110.Location = New System.Drawing.Point(126, 171)
         Me.Label110.Name = "Label110"
@@ -1546,7 +1496,6 @@ Partial Class Form1
         '
         'Label30
         '
-        Me.Label30.AutoSize = False
         Me.Label30.Font = New System.Drawing.Font("MS UI Gothic", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label30.Location = New System.Drawing.Point(144, 12)
         Me.Label30.Name = "Label30"
@@ -1584,7 +1533,6 @@ Partial Class Form1
         '
         'Label24
         '
-        Me.Label24.AutoSize = False
         Me.Label24.Font = New System.Drawing.Font("MS UI Gothic", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.Label24.Location = New System.Drawing.Point(416, 10)
         Me.Label24.Name = "Label24"

@@ -2100,6 +2100,7 @@ k1:
                     igsize(0, inn) = 0
                     igsize(1, inn) = 0
                     igsize(2, inn) = 0
+                    Dialog1.kazu = inn + 1
                     If inn >= Dialog1.starts And inn < (Dialog1.starts + 10) Then
                         If inn = 0 Then
                             boo035 = 0
@@ -2166,7 +2167,7 @@ k1:
             subetemaisu = 0
             For o As Integer = 0 To jj - 1
 
-                subetemaisu = subetemaisu + imaisu(o)
+                If imaisu(o) > 0 Then subetemaisu = subetemaisu + imaisu(o)
 
             Next
             Form1.Label24.Text = subetemaisu.ToString + "枚"

@@ -11,6 +11,7 @@ Public Module Ui
     Private ReadOnly handlers As New Queue(Of Func(Of Form, Boolean))
     Private waited As Integer
     Private lastBox As Form
+    Private lastTop As Form
     Public ReadOnly Seen As New List(Of String)
     Public ReadOnly Unexpected As New List(Of String)
 
@@ -75,6 +76,8 @@ Public Module Ui
             If f.Modal AndAlso f.Visible Then top = f
         Next
         If top Is Nothing Then waited = 0 : Return
+        ' A form is handled from its second tick on, after its Shown handlers have run.
+        If top IsNot lastTop Then lastTop = top : Return
         If IsMessageBox(top) AndAlso top IsNot lastBox Then
             lastBox = top
             Seen.Add(CStr(top.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(top)))
@@ -91,4 +94,36 @@ Public Module Ui
             End If
         End If
     End Sub
+End Module
+
+' Starts the program as the start command does (Form17's Load and Shown, with the lab server
+' stand-in up), once per run; again after a test closed it.
+Public Module Program
+    Private top As Form17
+
+    Public Function Start() As Form17
+        If top IsNot Nothing AndAlso Not top.IsDisposed Then Return top
+        top = Forms.Form17
+        ShowAndWait(top)
+        Return top
+    End Function
+
+    ''' <summary>Shows f and pumps messages until its Shown handlers have run.</summary>
+    Public Sub ShowAndWait(f As Form)
+        Dim shown As Boolean = False
+        AddHandler f.Shown, Sub() shown = True
+        f.Show()
+        Dim until = Now.AddSeconds(60)
+        Do Until shown OrElse f.IsDisposed OrElse Now > until
+            System.Windows.Forms.Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+    End Sub
+
+    ''' <summary>The lab server stand-in's files (LABROOT), as a local path.</summary>
+    Public Function Lab(path As String) As String
+        Return IO.Path.Combine(Environment.GetEnvironmentVariable("LABROOT"), "www", "site2", path)
+    End Function
+
+    Public ReadOnly Sjis As Encoding = Encoding.GetEncoding("Shift_JIS")
 End Module

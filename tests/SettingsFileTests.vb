@@ -5,6 +5,7 @@ Public Class SettingsFileTests
     <Fact>
     Public Sub SettingsSurviveExportAndImport()
         Ui.Run(Sub()
+                   Dim saved = File.ReadAllBytes("c:\flinkneo\setting1.csv")
                    Dim s = calbevo.My.MySettings.Default
                    s.tenmei1 = "テスト写真店"
                    s.netspeed1 = 250000
@@ -30,12 +31,15 @@ Public Class SettingsFileTests
                    Assert.Equal("U3", s.userID3)
                    Assert.Equal(8.0, s.shouhizeiritsu1)
                    Assert.Equal("c:\DIOUT", s.D9T11)
+                   File.WriteAllBytes("c:\flinkneo\setting1.csv", saved)
+                   s.Reload()
                End Sub)
     End Sub
 
     <Fact>
     Public Sub ImportSkipsABadLineAndKeepsTheRest()
         Ui.Run(Sub()
+                   Dim saved = File.ReadAllBytes("c:\flinkneo\setting1.csv")
                    Dim s = calbevo.My.MySettings.Default
                    File.WriteAllText("c:\flinkneo\setting1.csv",
                                      "[CD書込み],maybe" & vbCrLf & "[店名],二行目の店" & vbCrLf,
@@ -44,6 +48,8 @@ Public Class SettingsFileTests
                    Module2.UPsaiyomikomi()
                    Assert.True(s.cdkakiko)
                    Assert.Equal("二行目の店", s.tenmei1)
+                   File.WriteAllBytes("c:\flinkneo\setting1.csv", saved)
+                   s.Reload()
                End Sub)
     End Sub
 End Class
