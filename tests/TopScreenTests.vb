@@ -144,7 +144,7 @@ Public Class TopScreenTests
                    Program.ShowAndWait(f)
                    f.Button7.PerformClick()
                    Dim until = Now.AddSeconds(10)
-                   Do Until File.Exists(script & ".out") OrElse Now > until : Threading.Thread.Sleep(50) : Loop
+                   Do Until (File.Exists(script & ".out") AndAlso New FileInfo(script & ".out").Length > 0) OrElse Now > until : Threading.Thread.Sleep(50) : Loop
                    Assert.Equal("http://printserver.example/site2/", File.ReadAllText(script & ".out").Trim())
                    Assert.True(f.IsDisposed)
                End Sub)
