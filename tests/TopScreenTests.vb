@@ -60,6 +60,19 @@ Public Class TopScreenTests
     End Sub
 
     <Fact>
+    Public Sub TheRemovalFlagRunsTheSafeRemovalToolOnce()
+        Ui.Run(Sub()
+                   Program.Start()
+                   File.WriteAllText("c:\flinkneo\flag.ini", "True", Sjis)
+                   Dim f As New Form17
+                   Program.ShowAndWait(f)
+                   Assert.Contains("shell32.dll,Control_RunDLL hotplug.dll", File.ReadAllText(IO.Path.Combine(Environment.GetEnvironmentVariable("WINROOT"), "rundll32.log")))
+                   Assert.False(File.Exists("c:\flinkneo\flag.ini"))
+                   f.Dispose()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub NoticesAreDownloadedAndTheAttachmentSaved()
         Ui.Run(Sub()
                    Dim f = Program.Start()
@@ -124,6 +137,12 @@ Public Class TopScreenTests
                        Program.ShowAndWait(f)
                        Assert.StartsWith("Ver.14.0.1", text)
                        Assert.False(f.IsDisposed)
+                       Ui.OnDialog(Of Dialog7)(Sub(d)
+                                                   text = d.TextBox1.Text
+                                                   d.Cancel_Button.PerformClick()
+                                               End Sub)
+                       GetType(Form17).GetMethod("Label2_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {f.Label2, EventArgs.Empty})
+                       Assert.StartsWith("旧バージョンへもどしますか？", text)
                        f.Dispose()
                    Finally
                        File.WriteAllBytes(Lab("appli/upgrade.ini"), ini)
