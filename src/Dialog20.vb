@@ -310,8 +310,6 @@ Public Class Dialog20
         Dim lognoname As String = ""
         Dim searchOpt As System.IO.SearchOption
         searchOpt = New System.IO.SearchOption()
-        tempoID = My.Settings.misecode1
-        tempoPASS = My.Settings.ftppass1
         tenmei1 = My.Settings.tenmei1
         tentantou1 = My.Settings.tantousha1
         tendenwa1 = My.Settings.denwabangou1
@@ -322,7 +320,6 @@ Public Class Dialog20
         If tempo = "" Or tempo2 = "" Or serverftp = "" Or serverftp2 = "" Or serverftp3 = "" Or serverftp4 = "" Then
             MessageBox.Show("接続設定ファイルエラー", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             TopMost = False
-            TopLevel = False
             Dialog12.ShowDialog()
             Exit Sub
         End If
@@ -964,12 +961,12 @@ Public Class Dialog20
                     'Windowsのデフォルトプリンタ
                     Dim WshNetwork As Type
 
-                    'ネットワークの種類
-                    WshNetwork = Type.GetTypeFromProgID("WScript.Network")
-
                     'プリンタの操作
                     Dim Network As Object
-                    Network = Activator.CreateInstance(WshNetwork)
+                    Network = CreateObject("WScript.Network")
+
+                    'ネットワークの種類
+                    WshNetwork = Network.GetType()
 
                     'デフォルトプリンタを変更する
                     WshNetwork.InvokeMember("SetDefaultPrinter",

@@ -2,7 +2,8 @@
 ' on one long-lived UI thread (Ui.Run). The message boxes and modal dialogs the program opens are
 ' answered there, in order, by the handlers a test queues (Ui.Answer, Ui.OnDialog); their texts
 ' are kept in Ui.Seen. A modal window nobody expected is cancelled after a few seconds and noted
-' in Ui.Unexpected.
+' in Ui.Unexpected. A handler that opens another modal window does so with BeginInvoke (the
+' timer does not tick inside its own Tick).
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Module Ui

@@ -177,11 +177,12 @@ Public Class TopScreenTests
                    Dim m = GetType(Form17).GetMethod("Panel1_DoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                    m.Invoke(f, {f.Panel1, EventArgs.Empty})
                    Assert.Empty(Ui.Unexpected)
+                   Dim f1 = Forms.Form1
                    f.Button4.PerformClick()
-                   Assert.Equal(1, Forms.Form1.watashi)
-                   Assert.True(f.IsDisposed)
                    ' Application.Exit posted a quit message; this run goes on, so it is drained.
                    System.Windows.Forms.Application.DoEvents()
+                   Assert.Equal(1, f1.watashi)
+                   Assert.True(f.IsDisposed)
                End Sub)
     End Sub
 End Class

@@ -40,7 +40,8 @@ Namespace WScript
     <System.Runtime.InteropServices.ProgId("WScript.Network")>
     Public Class Network
         Public Sub SetDefaultPrinter(ByVal Printer As String)
-            Dim p As Process = Process.Start(New ProcessStartInfo("lpoptions", "-d """ & Printer & """") With {.UseShellExecute = False})
+            Dim p As Process = Process.Start(New ProcessStartInfo("lpoptions", "-d """ & Printer & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            p.StandardOutput.ReadToEnd()
             p.WaitForExit()
             If p.ExitCode <> 0 Then Throw New InvalidOperationException("SetDefaultPrinter: " & Printer)
         End Sub

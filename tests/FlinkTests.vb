@@ -1,0 +1,216 @@
+' F-Link sending from Dialog20 (opened by the top screen's F-Link-Neo button): the bulk folder
+' send (J9) with its slip print, the file-selection send (J10), the security login (J11) and the
+' send's error paths (no ID, server closed, no photos, refused upload).
+Public Class FlinkTests
+
+    <Fact>
+    Public Sub BulkSendUploadsTheFolderPrintsTheSlipAndLogsTheOrder()
+        Kept(Sub()
+                 Dim dir = Photos(3, True)
+                 Dim no = CInt(File.ReadAllText(Lab("customer/orderno1.csv"))) + 1
+                 Dim pdfs = PdfFiles()
+                 Forms.Dialog9.CheckBox15.Checked = True
+                 calbevo.My.MySettings.Default.pprintername = "PDF"
+                 InDialog20(Sub(d)
+                                Ui.OnDialog(Of Dialog10)(Sub(z) CType(z.Controls.OfType(Of Panel)().Last().Controls("0001"), Button).PerformClick())
+                                Ui.OnDialog(Of Dialog18)(Sub(m)
+                                                             m.RichTextBox1.Text = "連絡事項：" & vbCrLf & "急ぎ"
+                                                             m.OK_Button.PerformClick()
+                                                         End Sub)
+                                Ui.Answer(DialogResult.OK)
+                                Ui.Answer(DialogResult.OK)
+                                Ui.Answer(DialogResult.Yes)
+                                d.Button5.PerformClick()
+                                d.Button3.PerformClick()
+                                d.TextBox2.Text = "山田 様"
+                                d.NumericUpDown1.Value = 2
+                                d.GetType().GetMethod("RichTextBox1_MouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {d, Nothing})
+                                d.TextBox1.Text = dir
+                                d.CheckBox1.Checked = True
+                                d.Button2.PerformClick()
+                                Assert.Equal("終了", d.Button7.Text)
+                            End Sub)
+                 Assert.Empty(Ui.Unexpected)
+                 Assert.Contains("画像コマ数＝3個 各2枚 総枚数＝6枚", Ui.Seen(0))
+                 Assert.Equal("現像所へ送信完了", Ui.Seen(1))
+                 Assert.Equal(no.ToString(), File.ReadAllText(Lab("customer/orderno1.csv")))
+                 Dim names = Directory.GetFiles(Lab("T1234pw5678")).Select(Function(p) IO.Path.GetFileName(p)).ToList()
+                 Dim ts = names.Single(Function(n) n.EndsWith("_START.TXT")).Replace("_START.TXT", "")
+                 For Each n In {"_2L_光沢_p1.jpg", "_2L_光沢_p2.jpg", "_2L_光沢_p3.jpg", "_FA_山田_様.csv", ".txt", "_END2.TXT"}
+                     Assert.Contains(ts & n, names)
+                 Next
+                 Dim list = File.ReadAllText(Lab("T1234pw5678/" & ts & "_FA_山田_様.csv"), Sjis)
+                 Assert.Contains("連絡事項：急ぎ", list)
+                 Assert.Contains(no & ",p3.jpg,2L,光沢,2,,メモ：,3,P,3", list)
+                 Assert.Contains(no & ",FolderAll_山田_様,003:2L/光沢 ,送信済,", File.ReadAllText("c:\FLINK_DATA\order.log", Sjis))
+                 Assert.Contains("未処理," & no.ToString("0000000") & "," & ts & "_FA_山田_様,3,P,003:2L/光沢,", File.ReadAllText(Lab("logs/orderlog_T1234.csv"), Sjis))
+                 Assert.Contains("注文番号：" & no.ToString("0000000"), Forms.Form3.RichTextBox15.Text)
+                 Dim until = Now.AddSeconds(20)
+                 Do Until PdfFiles().Except(pdfs).Any() OrElse Now > until : Threading.Thread.Sleep(200) : Loop
+                 Assert.NotEmpty(PdfFiles().Except(pdfs))
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FileSelectionLoadsThePhotosIntoTheOrderScreenInFLinkMode()
+        Kept(Sub()
+                 Dim dir = Photos(2, False)
+                 InDialog20(Sub(d)
+                                Ui.OnDialog(Of Dialog5_A)(Sub(a)
+                                                              a.GetType().GetMethod("tsuika", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(a, {dir})
+                                                              a.OK_Button.PerformClick()
+                                                          End Sub)
+                                d.Button6.PerformClick()
+                            End Sub)
+                 Assert.Empty(Ui.Unexpected)
+                 Assert.Equal(2, mode1)
+                 Assert.Equal(2, mode2)
+                 Assert.True(Forms.Form1.Visible)
+                 Assert.Equal("p1.jpg", Forms.Form1.Label1.Text)
+                 Assert.Equal("p2.jpg", iname(1))
+                 Forms.Form1.Hide()
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SecurityLoginLetsOnlyAUsersIdAndPasswordThroughAndTheAdminMenuAndStopReturn()
+        Kept(Sub()
+                 Dim d12 = Forms.Dialog12
+                 Program.Start()
+                 Forms.Dialog9.CheckBox16.Checked = True
+                 d12.TextBox10.Text = "T5678" : d12.TextBox11.Text = "pw0000" : d12.TName2.Text = "鈴木"
+                 Ui.OnDialog(Of Dialog31)(Sub(d)
+                                              Assert.Equal("サンプル写真店", d.TextBox2.Text)
+                                              d.TextBox1.Text = "T5678" : d.TextBox3.Text = "pw5678"
+                                              d.BeginInvoke(Sub() d.OK_Button.PerformClick())
+                                          End Sub)
+                 Ui.Answer(DialogResult.OK)
+                 Ui.OnDialog(Of Dialog31)(Sub(d) d.Cancel_Button.PerformClick())
+                 Program.Start().Button2.PerformClick()
+                 Assert.Equal("IDまたはパスワードが違います。", Ui.Seen.Single())
+                 Assert.Equal(0, wwttaa)
+                 Assert.False(Forms.Dialog20.Visible)
+                 Dim label As String = Nothing
+                 Ui.OnDialog(Of Dialog31)(Sub(d)
+                                              d.TextBox1.Text = "T5678" : d.TextBox3.Text = "pw0000"
+                                              d.OK_Button.PerformClick()
+                                          End Sub)
+                 InDialog20(Sub(d)
+                                label = d.Label7.Text
+                                Ui.OnDialog(Of Form2)(Sub(m) m.Button2.PerformClick())
+                                d.管理画面ToolStripMenuItem.PerformClick()
+                                Assert.False(d.Button2.Enabled)
+                            End Sub)
+                 Assert.Equal(FormWindowState.Normal, Program.Start().WindowState)
+                 Assert.Equal("ユーザー：鈴木 ＩＤ：T5678", label)
+                 Assert.Equal("pw0000", tempoPASS)
+                 Assert.True(d12.RadioButton2.Checked)
+                 Assert.Empty(Ui.Unexpected)
+             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NoIdAClosedServerAnEmptyFolderAndARefusedUploadStopTheSend()
+        Kept(Sub()
+                 Dim dir = Photos(1, True)
+                 Dim id = tempoID
+                 tempoID = ""
+                 InDialog20(Sub(d)
+                                Ui.Answer(DialogResult.OK)
+                                Ui.OnDialog(Of Dialog12)(Sub(m) m.Cancel_Button.PerformClick())
+                                d.Button5.PerformClick()
+                                d.TextBox1.Text = dir
+                                d.Button2.PerformClick()
+                                Assert.True(d.Visible)
+                            End Sub)
+                 Assert.Equal("接続設定ファイルエラー", Ui.Seen.Last())
+                 tempoID = id
+                 File.WriteAllText(Lab("logs/orderlog_T1234on.ini"), "on" & vbCrLf)
+                 InDialog20(Sub(d) Send(d, dir))
+                 Assert.Equal("現在サーバーは一時閉鎖中です。", Ui.Seen.Last())
+                 File.Delete(Lab("logs/orderlog_T1234on.ini"))
+                 InDialog20(Sub(d) Send(d, dir, False))
+                 Assert.StartsWith("有効な画像ファイルが見つかりませんでした。", Ui.Seen.Last())
+                 Directory.Move(Lab("T1234pw5678"), Lab("T1234pw5678.x"))
+                 Dim log As String = Nothing
+                 InDialog20(Sub(d) log = Send(d, dir))
+                 Assert.Contains("エラー", log)
+                 Assert.Contains("550", log)
+                 Assert.DoesNotContain("送信完了", log)
+                 Assert.Empty(Ui.Unexpected)
+             End Sub)
+    End Sub
+
+    ' Bulk mode, the folder, 転送開始 (its message box answered OK); returns the transfer log.
+    Private Shared Function Send(d As Dialog20, dir As String, Optional subfolders As Boolean = True) As String
+        Ui.Answer(DialogResult.OK)
+        d.Button5.PerformClick()
+        d.TextBox1.Text = dir
+        d.CheckBox1.Checked = subfolders
+        d.Button2.PerformClick()
+        Return d.RichTextBox2.Text
+    End Function
+
+    ' Opens Dialog20 from the top screen's F-Link-Neo button, runs body in it, then 中止.
+    Private Shared Sub InDialog20(body As Action(Of Dialog20))
+        Dim failure As Exception = Nothing
+        Ui.OnDialog(Of Dialog20)(Sub(d) d.BeginInvoke(Sub()
+                                                          Try
+                                                              body(d)
+                                                          Catch ex As Exception
+                                                              failure = ex
+                                                          End Try
+                                                          d.Button7.PerformClick()
+                                                      End Sub))
+        Program.Start().Button2.PerformClick()
+        If failure IsNot Nothing Then Throw New Exception(failure.Message, failure)
+    End Sub
+
+    ' n small photos p1.jpg.. in a new folder, the last one in its subfolder when inSub.
+    Private Shared Function Photos(n As Integer, inSub As Boolean) As String
+        Dim dir = IO.Path.GetFullPath("photos" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(IO.Path.Combine(dir, "sub"))
+        For i = 1 To n
+            Using b As New Bitmap(40, 30)
+                b.Save(IO.Path.Combine(If(inSub And i = n, IO.Path.Combine(dir, "sub"), dir), "p" & i & ".jpg"), Imaging.ImageFormat.Jpeg)
+            End Using
+        Next
+        Return dir
+    End Function
+
+    Private Shared Function PdfFiles() As String()
+        Return If(Directory.Exists("/root/PDF"), Directory.GetFiles("/root/PDF"), New String() {})
+    End Function
+
+    ' Runs body on the UI thread with the lab's files, the shop's files and the settings and
+    ' globals the sends change put back afterwards.
+    Private Shared Sub Kept(body As Action)
+        Ui.Run(Sub()
+                   Program.Start()
+                   Dim roots = {Lab(""), "c:\flinkneo", "c:\FLINK_DATA"}
+                   Dim dirs = roots.SelectMany(Function(r) Directory.GetDirectories(r, "*", SearchOption.AllDirectories)).ToList()
+                   Dim files = roots.SelectMany(Function(r) Directory.GetFiles(r, "*", SearchOption.AllDirectories)).ToDictionary(Function(p) p, Function(p) File.ReadAllBytes(p))
+                   Dim s = calbevo.My.MySettings.Default
+                   Dim user = {s.misecode1, s.ftppass1, s.userName0, s.userIndex.ToString(), tempoID, tempoPASS, usernameA}
+                   Try
+                       body()
+                   Finally
+                       For Each d In roots.SelectMany(Function(r) Directory.GetDirectories(r, "*", SearchOption.AllDirectories)).Except(dirs).ToList()
+                           If Directory.Exists(d) Then Directory.Delete(d, True)
+                       Next
+                       For Each f In roots.SelectMany(Function(r) Directory.GetFiles(r, "*", SearchOption.AllDirectories)).Except(files.Keys).ToList()
+                           File.Delete(f)
+                       Next
+                       For Each f In files
+                           Directory.CreateDirectory(IO.Path.GetDirectoryName(f.Key))
+                           File.WriteAllBytes(f.Key, f.Value)
+                       Next
+                       s.misecode1 = user(0) : s.ftppass1 = user(1) : s.userName0 = user(2) : s.userIndex = CInt(user(3)) : s.Save()
+                       tempoID = user(4) : tempoPASS = user(5) : usernameA = user(6)
+                       Forms.Dialog12.RadioButton1.Checked = True
+                       Forms.Dialog12.TextBox10.Text = "" : Forms.Dialog12.TextBox11.Text = ""
+                       Forms.Dialog9.CheckBox16.Checked = False
+                   End Try
+               End Sub)
+    End Sub
+End Class
