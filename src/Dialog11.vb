@@ -142,10 +142,7 @@ jjj:
             ListView1.Items(go70o).SubItems.Add(cells1(8, u))
             ListView1.Items(go70o).SubItems.Add(cells1(9, u))
             row222 = cells1(1, u)
-            row3333 = cells1(4, u)
-            row3333 = row3333.Replace("/", "_")
-            row3333 = row3333.Replace(":", "_")
-            row3333 = row3333.Replace(" ", "_")
+            row3333 = CDate(cells1(4, u)).ToString("yyyy_MM_dd_HH_mm_ss")
             If cells1(7, u) = 3 Then
                 row222 = row222.Replace("FolderAll", "FA")
             End If
@@ -238,6 +235,7 @@ jjj:
     Private Sub Dialog11_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         wwwww = False
+        DialogResult = Windows.Forms.DialogResult.None
 
         Location = Screen1.Bounds.Location
         System.Windows.Forms.Application.DoEvents()
@@ -639,7 +637,7 @@ jjj:
                             prtelCount2 = prtelCount2 + 1
                             System.Windows.Forms.Application.DoEvents()
                             If DialogResult = Windows.Forms.DialogResult.Cancel Then
-                                Exit Sub
+                                GoTo lastttt2
                             End If
                             IO.File.SetAttributes(d11t, IO.FileAttributes.Normal)
 
@@ -696,7 +694,7 @@ jjj:
 
                             System.Windows.Forms.Application.DoEvents()
                             If DialogResult = Windows.Forms.DialogResult.Cancel Then
-                                Exit Sub
+                                GoTo lastttt2
                             End If
 
                         Next itm2
@@ -763,7 +761,7 @@ jjj:
                                 ToolStripProgressBar1.Value = d10t
                                 System.Windows.Forms.Application.DoEvents()
                                 If DialogResult = Windows.Forms.DialogResult.Cancel Then
-                                    Exit Sub
+                                    GoTo lastttt2
                                 End If
                             End If
 
@@ -1024,10 +1022,8 @@ jjj:
 
                             If Form28.F28Print = True Then
 
-                                Dim wshType As Type =
-                                    System.Type.GetTypeFromProgID("WScript.Network")
-                                Dim wshObj As Object =
-                                    System.Activator.CreateInstance(wshType)
+                                Dim wshObj As Object = CreateObject("WScript.Network")
+                                Dim wshType As Type = wshObj.GetType()
 
                                 wshType.InvokeMember("SetDefaultPrinter",
                                     System.Reflection.BindingFlags.InvokeMethod,
@@ -1047,10 +1043,8 @@ jjj:
                                     If Dialog9.CheckBox15.Checked And logall5 Then
                                         If RadioButton1.Checked Then
 
-                                            Dim wshType As Type =
-                                System.Type.GetTypeFromProgID("WScript.Network")
-                                            Dim wshObj As Object =
-                                System.Activator.CreateInstance(wshType)
+                                            Dim wshObj As Object = CreateObject("WScript.Network")
+                                            Dim wshType As Type = wshObj.GetType()
 
                                             wshType.InvokeMember("SetDefaultPrinter",
                 System.Reflection.BindingFlags.InvokeMethod,
@@ -1064,10 +1058,8 @@ jjj:
                                         Else
                                             Dim result8 As DialogResult = MessageBox.Show("発注書を印刷しますか？", "発注書印刷", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                                             If result8 = Windows.Forms.DialogResult.Yes Then
-                                                Dim wshType As Type =
-                        System.Type.GetTypeFromProgID("WScript.Network")
-                                                Dim wshObj As Object =
-                        System.Activator.CreateInstance(wshType)
+                                                Dim wshObj As Object = CreateObject("WScript.Network")
+                                                Dim wshType As Type = wshObj.GetType()
 
                                                 wshType.InvokeMember("SetDefaultPrinter",
         System.Reflection.BindingFlags.InvokeMethod,
@@ -1087,6 +1079,7 @@ jjj:
                                 End If
                             End If
                         End If
+                        wwwww = False
                         ListView1.Items(u).Checked = False
                         ListView1.Items(u).SubItems(3).Text = "送信済"
                         ListView1.Items(u).ForeColor = Color.Black
@@ -1102,14 +1095,16 @@ jjj:
         Next u
         d8t = d9t5 & "\orderkanri.csv"
         d6t = "orderlog_" & tempoID & ".csv"
-        logchecksub(d8t)
+        If Not ok11 Then
+            logchecksub(d8t)
 
-        watashi000 = 0
-        dalnovelUPDOWN.UPCOMMAND(51, "957", d8t, serverftp2 & "logs/" & d6t, serverftp3, serverftp4, False, netspeed, True)
-        If watashi000 = 1 Then
-            Form7.Close()
-            MessageBox.Show("インターネット回線接続エラーが起こりました転送作業を中断します。もう一度送信してください。" & vbCrLf & "再度エラーとなる場合はフジカラーへお問い合わせください。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            GoTo lastttt2
+            watashi000 = 0
+            dalnovelUPDOWN.UPCOMMAND(51, "957", d8t, serverftp2 & "logs/" & d6t, serverftp3, serverftp4, False, netspeed, True)
+            If watashi000 = 1 Then
+                Form7.Close()
+                MessageBox.Show("インターネット回線接続エラーが起こりました転送作業を中断します。もう一度送信してください。" & vbCrLf & "再度エラーとなる場合はフジカラーへお問い合わせください。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                GoTo lastttt2
+            End If
         End If
 
 
@@ -1324,6 +1319,7 @@ jjj33:
         rowall = ListView1.Items.Count
         If rowall = 0 Then Exit Sub
         d16t = 0
+        wwwww = False
 
         For u As Integer = 0 To rowall - 1
             obj17Del = False
@@ -1398,9 +1394,7 @@ jjj:
                     If IO.File.Exists(d10t) Then
                         My.Computer.FileSystem.DeleteFile(d10t)
                     End If
-                    If bmode = 0 Then
-                        cells1(3, Val(ListView1.Items(u).SubItems(11).Text)) = "削除済"
-                    End If
+                    cells1(3, Val(ListView1.Items(u).SubItems(11).Text)) = "削除済"
                 End If
 jjj5:
             End If
@@ -1471,7 +1465,7 @@ jjj5:
 
         wwwww = False
         For s7 = 0 To ListView1.Items.Count - 1 Step 1
-            If ListView1.Items(s7).SubItems(5).Text = "外注" And ListView1.Items(s7).SubItems(3).Text = "保存中" Then
+            If ListView1.Items(s7).SubItems(5).Text = "外注" And ListView1.Items(s7).SubItems(3).Text = "未送信" Then
                 ListView1.Items(s7).Checked = True
             Else
                 ListView1.Items(s7).Checked = False

@@ -13,6 +13,7 @@ Public Module Ui
     Private waited As Integer
     Private lastBox As Form
     Private lastTop As Form
+    Private ReadOnly handled As New HashSet(Of Form)
     Public ReadOnly Seen As New List(Of String)
     Public ReadOnly Unexpected As New List(Of String)
 
@@ -28,7 +29,7 @@ Public Module Ui
         Dim failure As Exception = Nothing
         work.Add(Sub()
                      Try
-                         handlers.Clear() : Seen.Clear() : Unexpected.Clear()
+                         handlers.Clear() : Seen.Clear() : Unexpected.Clear() : handled.Clear()
                          body()
                      Catch ex As Exception
                          failure = ex
@@ -85,8 +86,9 @@ Public Module Ui
         End If
         If handlers.Count > 0 AndAlso handlers.Peek()(top) Then
             handlers.Dequeue()
+            handled.Add(top)
             waited = 0
-        Else
+        ElseIf Not handled.Contains(top) Then
             waited += 1
             If waited > 30 Then
                 Unexpected.Add(top.GetType().Name & ": " & top.Text & " " & String.Join("|", Seen))
