@@ -74,6 +74,7 @@ Public Class Dialog10
                 m_button(iiii - 1) = Nothing
             End If
         Next
+        ReDim m_button(sizeA - 1)
 
 
         If Not IsNothing(Panel1) Then

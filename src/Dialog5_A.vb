@@ -31,6 +31,11 @@ Public Class Dialog5_A
         End If
     End Sub
 
+    Private Sub Dialog5_A_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' Each opening starts a new list, so one customer's photos never join the next order.
+        ListView1.Items.Clear()
+    End Sub
+
     Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()

@@ -9,15 +9,16 @@ Public Class Form10001
     End Sub
 
     ''' <summary>
-    ''' Copies every frame main_CDMAKE loaded (error frames and skipped files have an empty items
-    ''' entry) into c:\CDMAKER\dirname555, then asks for the disc with Dialog17.
+    ''' Copies every frame main_CDMAKE loaded into c:\CDMAKER\dirname555, then asks for the disc
+    ''' with Dialog17. Skipped files have an empty items entry; a file that could not be read is
+    ''' marked "error" in otems and is left out.
     ''' </summary>
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         dirname555 = TextBox1.Text
         Dim d As String = "c:\CDMAKER\" & dirname555
         System.IO.Directory.CreateDirectory(d)
         For i As Integer = 0 To UBound(items)
-            If items(i) <> "" Then
+            If items(i) <> "" And otems(i) <> "error" Then
                 System.IO.File.Copy(items(i), d & "\" & iname(i), True)
             End If
         Next

@@ -28,6 +28,8 @@ Public Class Form25
         Next
 
         Example_RotateJPEG.hyouji()
+        ' hyouji drops the page's crop frames (and with them the frame clicks); FoBaBu draws them.
+        Form1.FoBaBu()
         Form7.TopMost = True
         On Error GoTo 0
         Me.Close()

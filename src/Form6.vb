@@ -57,6 +57,10 @@ Public Class Form6
         mode1 = 1
         mode10 = 1
         tko = True
+        ' Form2's CD output hides these three.
+        Dialog5_A.Label3.Visible = True
+        Dialog5_A.NumericUpDown1.Visible = True
+        Dialog5_A.CheckBox1.Visible = True
         Dialog5_A.CheckBox1.Checked = CheckBox1.Checked
         Dialog5_A.ShowDialog()
     End Sub

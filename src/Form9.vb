@@ -8,9 +8,6 @@ Public Class Form9
     Private Sub Form9_Load(sender As Object, e As EventArgs) Handles Me.Load
         ' CD options only where CD writing is offered (Dialog9.CheckBox8).
         Button1.Enabled = Dialog9.CheckBox8.Checked
-        If Button1.Enabled = False Then
-            Form22.CheckBox1.Checked = False
-        End If
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

@@ -609,6 +609,7 @@ ek1:
 
             '基本設定読込
             UPsaiyomikomi()
+            shouhizeiritsu = My.Settings.shouhizeiritsu1
             CheckBox1.Checked = My.Settings.f17ch1
             Button1.Visible = My.Settings.buttonmode1
             Button2.Visible = My.Settings.buttonmode2
