@@ -8,7 +8,7 @@ Public Class FlinkTests
         Kept(Sub()
                  Dim dir = Photos(3, True)
                  Dim no = CInt(File.ReadAllText(Lab("customer/orderno1.csv"))) + 1
-                 Dim pdfs = PdfFiles()
+                 Dim pdfs = PrintedPdfs()
                  Forms.Dialog9.CheckBox15.Checked = True
                  calbevo.My.MySettings.Default.pprintername = "PDF"
                  InDialog20(Sub(d)
@@ -46,8 +46,8 @@ Public Class FlinkTests
                  Assert.Contains("未処理," & no.ToString("0000000") & "," & ts & "_FA_山田_様,3,P,003:2L/光沢,", File.ReadAllText(Lab("logs/orderlog_T1234.csv"), Sjis))
                  Assert.Contains("注文番号：" & no.ToString("0000000"), Forms.Form3.RichTextBox15.Text)
                  Dim until = Now.AddSeconds(20)
-                 Do Until PdfFiles().Except(pdfs).Any() OrElse Now > until : Threading.Thread.Sleep(200) : Loop
-                 Assert.NotEmpty(PdfFiles().Except(pdfs))
+                 Do Until PrintedPdfs().Except(pdfs).Any() OrElse Now > until : Threading.Thread.Sleep(200) : Loop
+                 Assert.NotEmpty(PrintedPdfs().Except(pdfs))
              End Sub)
     End Sub
 
@@ -178,37 +178,22 @@ Public Class FlinkTests
         Return dir
     End Function
 
-    Private Shared Function PdfFiles() As String()
-        Return If(Directory.Exists("/root/PDF"), Directory.GetFiles("/root/PDF"), New String() {})
-    End Function
-
     ' Runs body on the UI thread with the lab's files, the shop's files and the settings and
     ' globals the sends change put back afterwards.
     Private Shared Sub Kept(body As Action)
         Ui.Run(Sub()
                    Program.Start()
-                   Dim roots = {Lab(""), "c:\flinkneo", "c:\FLINK_DATA"}
-                   Dim dirs = roots.SelectMany(Function(r) Directory.GetDirectories(r, "*", SearchOption.AllDirectories)).ToList()
-                   Dim files = roots.SelectMany(Function(r) Directory.GetFiles(r, "*", SearchOption.AllDirectories)).ToDictionary(Function(p) p, Function(p) File.ReadAllBytes(p))
                    Dim s = calbevo.My.MySettings.Default
-                   Dim user = {s.misecode1, s.ftppass1, s.userName0, s.userIndex.ToString(), tempoID, tempoPASS, usernameA}
+                   Dim d12 = Forms.Dialog12
+                   Dim user = {s.misecode1, s.ftppass1, s.userName0, s.userIndex.ToString(), tempoID, tempoPASS, usernameA, d12.TextBox1.Text, d12.TextBox2.Text, d12.TUserName.Text}
                    Try
-                       body()
+                       KeepFiles(body)
                    Finally
-                       For Each d In roots.SelectMany(Function(r) Directory.GetDirectories(r, "*", SearchOption.AllDirectories)).Except(dirs).ToList()
-                           If Directory.Exists(d) Then Directory.Delete(d, True)
-                       Next
-                       For Each f In roots.SelectMany(Function(r) Directory.GetFiles(r, "*", SearchOption.AllDirectories)).Except(files.Keys).ToList()
-                           File.Delete(f)
-                       Next
-                       For Each f In files
-                           Directory.CreateDirectory(IO.Path.GetDirectoryName(f.Key))
-                           File.WriteAllBytes(f.Key, f.Value)
-                       Next
                        s.misecode1 = user(0) : s.ftppass1 = user(1) : s.userName0 = user(2) : s.userIndex = CInt(user(3)) : s.Save()
                        tempoID = user(4) : tempoPASS = user(5) : usernameA = user(6)
-                       Forms.Dialog12.RadioButton1.Checked = True
-                       Forms.Dialog12.TextBox10.Text = "" : Forms.Dialog12.TextBox11.Text = ""
+                       d12.TextBox1.Text = user(7) : d12.TextBox2.Text = user(8) : d12.TUserName.Text = user(9)
+                       d12.RadioButton1.Checked = True
+                       d12.TextBox10.Text = "" : d12.TextBox11.Text = ""
                        Forms.Dialog9.CheckBox16.Checked = False
                    End Try
                End Sub)

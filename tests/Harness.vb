@@ -1,9 +1,9 @@
 ' Test harness. The program keeps its default form instances per thread, so every test body runs
 ' on one long-lived UI thread (Ui.Run). The message boxes and modal dialogs the program opens are
 ' answered there, in order, by the handlers a test queues (Ui.Answer, Ui.OnDialog); their texts
-' are kept in Ui.Seen. A modal window nobody expected is cancelled after a few seconds and noted
-' in Ui.Unexpected. A handler that opens another modal window does so with BeginInvoke (the
-' timer does not tick inside its own Tick).
+' are kept in Ui.Seen. A modal window nobody expected is cancelled after a few seconds (one a
+' handler already had, after a minute) and noted in Ui.Unexpected. A handler that opens another
+' modal window does so with BeginInvoke (the timer does not tick inside its own Tick).
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 Public Module Ui
@@ -24,6 +24,7 @@ Public Module Ui
             uiThread.SetApartmentState(Threading.ApartmentState.STA)
             uiThread.IsBackground = True
             uiThread.Start()
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Run(AddressOf DisposeForms)
         End If
         Dim done As New Threading.ManualResetEventSlim()
         Dim failure As Exception = Nothing
@@ -59,6 +60,15 @@ Public Module Ui
                          End Function)
     End Sub
 
+    ' Disposes the program's forms at the end of the run, here on their thread: left to the
+    ' finalizer, Mono lays out an owner form whose fonts are already gone and the run fails.
+    Private Sub DisposeForms()
+        For Each fi In Forms.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim f = TryCast(fi.GetValue(Forms), Form)
+            If f IsNot Nothing Then f.Dispose()
+        Next
+    End Sub
+
     Private Function IsMessageBox(f As Form) As Boolean
         Return f.GetType().Name = "MessageBoxForm"
     End Function
@@ -88,9 +98,9 @@ Public Module Ui
             handlers.Dequeue()
             handled.Add(top)
             waited = 0
-        ElseIf Not handled.Contains(top) Then
+        Else
             waited += 1
-            If waited > 30 Then
+            If waited > If(handled.Contains(top), 600, 30) Then
                 Unexpected.Add(top.GetType().Name & ": " & top.Text & " " & String.Join("|", Seen))
                 top.DialogResult = DialogResult.Cancel
                 waited = 0
@@ -129,4 +139,37 @@ Public Module Program
     End Function
 
     Public ReadOnly Sjis As Encoding = Encoding.GetEncoding("Shift_JIS")
+
+    ''' <summary>
+    ''' Runs body and then puts the lab's files, c:\flinkneo and c:\FLINK_DATA back as they were:
+    ''' new files and folders go, changed and removed files come back (unchanged files are left
+    ''' alone; the program keeps some of them open).
+    ''' </summary>
+    Public Sub KeepFiles(body As Action)
+        Directory.CreateDirectory("c:\FLINK_DATA")
+        Dim roots = {Lab(""), "c:\flinkneo", "c:\FLINK_DATA"}
+        Dim dirs = roots.SelectMany(Function(r) Directory.GetDirectories(r, "*", SearchOption.AllDirectories)).ToList()
+        Dim files = roots.SelectMany(Function(r) Directory.GetFiles(r, "*", SearchOption.AllDirectories)).ToDictionary(Function(p) p, Function(p) File.ReadAllBytes(p))
+        Try
+            body()
+        Finally
+            For Each f In roots.SelectMany(Function(r) Directory.GetFiles(r, "*", SearchOption.AllDirectories)).Except(files.Keys).ToList()
+                File.Delete(f)
+            Next
+            For Each d In roots.SelectMany(Function(r) Directory.GetDirectories(r, "*", SearchOption.AllDirectories)).Except(dirs).ToList()
+                If Directory.Exists(d) Then Directory.Delete(d, True)
+            Next
+            dirs.ForEach(Sub(d) Directory.CreateDirectory(d))
+            For Each f In files
+                If Not File.Exists(f.Key) OrElse Not File.ReadAllBytes(f.Key).SequenceEqual(f.Value) Then File.WriteAllBytes(f.Key, f.Value)
+            Next
+        End Try
+    End Sub
+
+    ''' <summary>The PDFs the stand-in printer has written in this user's home (not HOME, which the test command moves).</summary>
+    Public Function PrintedPdfs() As String()
+        Dim home = File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
+        Dim dir = IO.Path.Combine(home, "PDF")
+        Return If(Directory.Exists(dir), Directory.GetFiles(dir), New String() {})
+    End Function
 End Module

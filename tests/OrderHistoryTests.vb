@@ -11,7 +11,7 @@ Public Class OrderHistoryTests
     Public Sub SendingTwoOrdersLandsThemOnTheLabMarksThemSentAndPrintsTheSlips()
         Kept(Sub()
                  Dim n = CInt(File.ReadAllText(Lab("customer/orderno1.csv")))
-                 Dim pdfs = PdfFiles()
+                 Dim pdfs = PrintedPdfs()
                  Forms.Dialog9.CheckBox15.Checked = True
                  calbevo.My.MySettings.Default.d11rd1 = True : calbevo.My.MySettings.Default.d11rd3 = False
                  InDialog11(Sub(d)
@@ -44,8 +44,8 @@ Public Class OrderHistoryTests
                  Assert.Contains(n + 2 & ",山田,005:六切/光沢,送信済,", orders)
                  Assert.Contains("注文番号：" & (n + 2).ToString("0000"), File.ReadAllText("c:\FLINK_DATA\log\" & A & "_山田.txt", Sjis))
                  Dim until = Now.AddSeconds(20)
-                 Do Until PdfFiles().Except(pdfs).Count() >= 2 OrElse Now > until : Threading.Thread.Sleep(200) : Loop
-                 Assert.True(PdfFiles().Except(pdfs).Count() >= 2)
+                 Do Until PrintedPdfs().Except(pdfs).Count() >= 2 OrElse Now > until : Threading.Thread.Sleep(200) : Loop
+                 Assert.True(PrintedPdfs().Except(pdfs).Count() >= 2)
              End Sub)
     End Sub
 
@@ -53,7 +53,7 @@ Public Class OrderHistoryTests
     Public Sub ThePreviewPrintsOnItsButtonAndStoppingKeepsWhatWasSent()
         Kept(Sub()
                  Dim n = CInt(File.ReadAllText(Lab("customer/orderno1.csv")))
-                 Dim pdfs = PdfFiles()
+                 Dim pdfs = PrintedPdfs()
                  Forms.Dialog9.CheckBox18.Checked = True
                  Dim slip As String = Nothing
                  InDialog11(Sub(d)
@@ -70,8 +70,8 @@ Public Class OrderHistoryTests
                  Assert.Contains(n + 1 & ",佐藤,003:2L/光沢,送信済,", orders)
                  Assert.Contains("未確定,佐藤,001:L/光沢,未送信,", orders)
                  Dim until = Now.AddSeconds(20)
-                 Do Until PdfFiles().Except(pdfs).Any() OrElse Now > until : Threading.Thread.Sleep(200) : Loop
-                 Assert.NotEmpty(PdfFiles().Except(pdfs))
+                 Do Until PrintedPdfs().Except(pdfs).Any() OrElse Now > until : Threading.Thread.Sleep(200) : Loop
+                 Assert.NotEmpty(PrintedPdfs().Except(pdfs))
              End Sub)
     End Sub
 
@@ -193,38 +193,19 @@ Public Class OrderHistoryTests
         Next
     End Sub
 
-    Private Shared Function PdfFiles() As String()
-        Return If(Directory.Exists("/root/PDF"), Directory.GetFiles("/root/PDF"), New String() {})
-    End Function
-
-    ' Runs body on the UI thread over freshly laid orders, as store T1234 with remote ordering on
-    ' and the slip printer set, then puts back the lab's files, the shop's files and the settings.
     Private Shared Sub Kept(body As Action)
         Ui.Run(Sub()
                    Program.Start()
-                   Directory.CreateDirectory("c:\FLINK_DATA")
-                   Dim roots = {Lab(""), "c:\flinkneo", "c:\FLINK_DATA"}
-                   Dim dirs = roots.SelectMany(Function(r) Directory.GetDirectories(r, "*", SearchOption.AllDirectories)).ToList()
-                   Dim files = roots.SelectMany(Function(r) Directory.GetFiles(r, "*", SearchOption.AllDirectories)).ToDictionary(Function(p) p, Function(p) File.ReadAllBytes(p))
                    Dim s = calbevo.My.MySettings.Default
                    Dim saved As Object() = {s.D11N1, s.d11rd1, s.d11rd2, s.d11rd3, Forms.Dialog9.CheckBox15.Checked, Forms.Dialog9.CheckBox18.Checked, s.d12ch1, s.pprintername, Forms.Dialog12.TextBox1.Text, Forms.Dialog12.TextBox2.Text}
                    s.d11rd1 = False : s.d11rd2 = False : s.d11rd3 = True : s.d12ch1 = True : s.pprintername = "PDF"
                    Forms.Dialog12.TextBox1.Text = "T1234" : Forms.Dialog12.TextBox2.Text = "pw5678"
                    Try
-                       Lay()
-                       body()
+                       KeepFiles(Sub()
+                                     Lay()
+                                     body()
+                                 End Sub)
                    Finally
-                       For Each d In roots.SelectMany(Function(r) Directory.GetDirectories(r, "*", SearchOption.AllDirectories)).Except(dirs).ToList()
-                           If Directory.Exists(d) Then Directory.Delete(d, True)
-                       Next
-                       For Each f In roots.SelectMany(Function(r) Directory.GetFiles(r, "*", SearchOption.AllDirectories)).Except(files.Keys).ToList()
-                           File.Delete(f)
-                       Next
-                       dirs.ForEach(Sub(d) Directory.CreateDirectory(d))
-                       For Each f In files
-                           Directory.CreateDirectory(IO.Path.GetDirectoryName(f.Key))
-                           File.WriteAllBytes(f.Key, f.Value)
-                       Next
                        s.D11N1 = saved(0) : s.d11rd1 = saved(1) : s.d11rd2 = saved(2) : s.d11rd3 = saved(3) : s.d12ch1 = saved(6) : s.pprintername = saved(7) : s.Save()
                        Forms.Dialog9.CheckBox15.Checked = saved(4) : Forms.Dialog9.CheckBox18.Checked = saved(5)
                        Forms.Dialog12.TextBox1.Text = saved(8) : Forms.Dialog12.TextBox2.Text = saved(9)
