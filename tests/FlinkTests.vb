@@ -45,9 +45,7 @@ Public Class FlinkTests
                  Assert.Contains(no & ",FolderAll_山田_様,003:2L/光沢 ,送信済,", File.ReadAllText("c:\FLINK_DATA\order.log", Sjis))
                  Assert.Contains("未処理," & no.ToString("0000000") & "," & ts & "_FA_山田_様,3,P,003:2L/光沢,", File.ReadAllText(Lab("logs/orderlog_T1234.csv"), Sjis))
                  Assert.Contains("注文番号：" & no.ToString("0000000"), Forms.Form3.RichTextBox15.Text)
-                 Dim until = Now.AddSeconds(20)
-                 Do Until PrintedPdfs().Except(pdfs).Any() OrElse Now > until : Threading.Thread.Sleep(200) : Loop
-                 Assert.NotEmpty(PrintedPdfs().Except(pdfs))
+                 Assert.True(NewPdfs(pdfs, 1) >= 1)
              End Sub)
     End Sub
 

@@ -166,10 +166,22 @@ Public Module Program
         End Try
     End Sub
 
-    ''' <summary>The PDFs the stand-in printer has written in this user's home (not HOME, which the test command moves).</summary>
+    ''' <summary>
+    ''' The PDFs the stand-in printer has written in this user's home (not HOME, which the test
+    ''' command moves).
+    ''' </summary>
     Public Function PrintedPdfs() As String()
         Dim home = File.ReadAllLines("/etc/passwd").First(Function(l) l.StartsWith(Environment.UserName & ":")).Split(":"c)(5)
         Dim dir = IO.Path.Combine(home, "PDF")
         Return If(Directory.Exists(dir), Directory.GetFiles(dir), New String() {})
+    End Function
+
+    ''' <summary>How many PDFs beyond before have appeared, waiting up to 20 s for count of them.</summary>
+    Public Function NewPdfs(before As String(), count As Integer) As Integer
+        Dim until = Now.AddSeconds(20)
+        Do Until PrintedPdfs().Except(before).Count() >= count OrElse Now > until
+            Threading.Thread.Sleep(200)
+        Loop
+        Return PrintedPdfs().Except(before).Count()
     End Function
 End Module

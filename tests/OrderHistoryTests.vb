@@ -43,9 +43,7 @@ Public Class OrderHistoryTests
                  Assert.Contains(n + 1 & ",佐藤,001:L/光沢,送信済,", orders)
                  Assert.Contains(n + 2 & ",山田,005:六切/光沢,送信済,", orders)
                  Assert.Contains("注文番号：" & (n + 2).ToString("0000"), File.ReadAllText("c:\FLINK_DATA\log\" & A & "_山田.txt", Sjis))
-                 Dim until = Now.AddSeconds(20)
-                 Do Until PrintedPdfs().Except(pdfs).Count() >= 2 OrElse Now > until : Threading.Thread.Sleep(200) : Loop
-                 Assert.True(PrintedPdfs().Except(pdfs).Count() >= 2)
+                 Assert.True(NewPdfs(pdfs, 2) >= 2)
              End Sub)
     End Sub
 
@@ -69,9 +67,7 @@ Public Class OrderHistoryTests
                  Dim orders = File.ReadAllText("c:\FLINK_DATA\order.log", Sjis)
                  Assert.Contains(n + 1 & ",佐藤,003:2L/光沢,送信済,", orders)
                  Assert.Contains("未確定,佐藤,001:L/光沢,未送信,", orders)
-                 Dim until = Now.AddSeconds(20)
-                 Do Until PrintedPdfs().Except(pdfs).Any() OrElse Now > until : Threading.Thread.Sleep(200) : Loop
-                 Assert.NotEmpty(PrintedPdfs().Except(pdfs))
+                 Assert.True(NewPdfs(pdfs, 1) >= 1)
              End Sub)
     End Sub
 
