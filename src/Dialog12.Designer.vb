@@ -152,6 +152,7 @@ Partial Class Dialog12
         Me.RadioButton1.Checked = True
         Me.RadioButton1.Location = New System.Drawing.Point(10, 42)
         Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(14, 13)
         Me.RadioButton1.TabIndex = 3
         Me.RadioButton1.TabStop = True
         Me.RadioButton1.Text = ""
@@ -186,6 +187,7 @@ Partial Class Dialog12
         Me.RadioButton2.AutoSize = True
         Me.RadioButton2.Location = New System.Drawing.Point(10, 70)
         Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(14, 13)
         Me.RadioButton2.TabIndex = 7
         Me.RadioButton2.Text = ""
         Me.RadioButton2.UseVisualStyleBackColor = True
@@ -219,6 +221,7 @@ Partial Class Dialog12
         Me.RadioButton3.AutoSize = True
         Me.RadioButton3.Location = New System.Drawing.Point(10, 98)
         Me.RadioButton3.Name = "RadioButton3"
+        Me.RadioButton3.Size = New System.Drawing.Size(14, 13)
         Me.RadioButton3.TabIndex = 11
         Me.RadioButton3.Text = ""
         Me.RadioButton3.UseVisualStyleBackColor = True
@@ -252,6 +255,7 @@ Partial Class Dialog12
         Me.RadioButton4.AutoSize = True
         Me.RadioButton4.Location = New System.Drawing.Point(10, 126)
         Me.RadioButton4.Name = "RadioButton4"
+        Me.RadioButton4.Size = New System.Drawing.Size(14, 13)
         Me.RadioButton4.TabIndex = 15
         Me.RadioButton4.Text = ""
         Me.RadioButton4.UseVisualStyleBackColor = True
@@ -285,6 +289,7 @@ Partial Class Dialog12
         Me.RadioButton5.AutoSize = True
         Me.RadioButton5.Location = New System.Drawing.Point(10, 154)
         Me.RadioButton5.Name = "RadioButton5"
+        Me.RadioButton5.Size = New System.Drawing.Size(14, 13)
         Me.RadioButton5.TabIndex = 19
         Me.RadioButton5.Text = ""
         Me.RadioButton5.UseVisualStyleBackColor = True

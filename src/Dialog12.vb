@@ -45,6 +45,7 @@ Public Class Dialog12
         My.Settings.d12ch1 = CheckBox1.Checked
         My.Settings.netspeed1 = netspeed
         My.Settings.Save()
+        Call setting_save()
 
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()

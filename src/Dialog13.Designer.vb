@@ -114,6 +114,7 @@ Partial Class Dialog13
         Me.RadioButton1.Checked = True
         Me.RadioButton1.Location = New System.Drawing.Point(10, 47)
         Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(80, 16)
         Me.RadioButton1.TabIndex = 1
         Me.RadioButton1.TabStop = True
         Me.RadioButton1.Text = "割引率"
@@ -139,6 +140,7 @@ Partial Class Dialog13
         Me.RadioButton2.AutoSize = True
         Me.RadioButton2.Location = New System.Drawing.Point(220, 47)
         Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(75, 16)
         Me.RadioButton2.TabIndex = 4
         Me.RadioButton2.Text = "割引額"
         Me.RadioButton2.UseVisualStyleBackColor = True

@@ -49,6 +49,7 @@ Public Class Dialog7_2
         ' The first line is the amount-based flag; every following line is "threshold,fee".
         file5.WriteLine(CheckBox1.Checked.ToString)
         Dim rowcount As Integer = DataGridView2.Rows.Count
+        ReDim Preserve kihon(1, rowcount - 1)
         For i = 0 To rowcount - 1
             ' Rows with an empty threshold are not written and leave kihon unchanged at that
             ' index. This includes the new-row placeholder, whose Nothing compares equal to "".
@@ -68,6 +69,7 @@ Public Class Dialog7_2
         My.Settings.ssize3 = NumericUpDown5.Value
         ' Settings are saved before the restart below, which would otherwise drop them.
         My.Settings.Save()
+        Call setting_save()
         ' Both branches close Form6 and restart so the program reloads what was just saved.
         If menuwatari <> 1 Then
             Form6.Close()
@@ -462,7 +464,7 @@ Public Class Dialog7_2
         Dim selectrow As Integer = 0
         Dim cnt2 As Integer
         ' Starts at 1, so a selection in row 0 leaves selectrow at 0 and that row is used.
-        For cnt2 = 1 To 299
+        For cnt2 = 1 To DataGridView1.Rows.Count - 1
             If DataGridView1.Rows(cnt2).Selected = True Then
                 selectrow = cnt2
                 Exit For

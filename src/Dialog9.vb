@@ -549,6 +549,7 @@ System.Text.Encoding.GetEncoding("Shift_JIS"))
         My.Settings.d9ch18 = CheckBox18.Checked
         My.Settings.d9tb18 = TextBox18.Text
         My.Settings.Save()
+        Call setting_save()
 
         '店舗情報ファイル（tenpojoho.ini の1行目、コントロールのない項目はそのまま）
         Dim tpfile As String = "c:\flinkneo\tenpojoho.ini"

@@ -121,22 +121,20 @@ Partial Class Form2
         Me.Button8.ForeColor = System.Drawing.Color.Red
         Me.Button8.Location = New System.Drawing.Point(38, 307)
         Me.Button8.Name = "Button8"
-        Me.Button8.Size = New System.Drawing.Size(262, 46)
+        Me.Button8.Size = New System.Drawing.Size(128, 46)
         Me.Button8.TabIndex = 8
         Me.Button8.Text = "CD/INDEX　出力"
         Me.Button8.UseVisualStyleBackColor = True
-        Me.Button8.Visible = False
         '
         'Button9
         '
         Me.Button9.Font = New System.Drawing.Font("MS UI Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
-        Me.Button9.Location = New System.Drawing.Point(25, 423)
+        Me.Button9.Location = New System.Drawing.Point(172, 307)
         Me.Button9.Name = "Button9"
-        Me.Button9.Size = New System.Drawing.Size(128, 48)
+        Me.Button9.Size = New System.Drawing.Size(128, 46)
         Me.Button9.TabIndex = 5
         Me.Button9.Text = "割引券発行"
         Me.Button9.UseVisualStyleBackColor = True
-        Me.Button9.Visible = False
         '
         'PrintDialog1
         '

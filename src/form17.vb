@@ -1186,7 +1186,7 @@ nb1:
 
                 If Not str4(5) = "" Then
                     For ati As Integer = 5 To 11
-                        If ati <> 8 Then
+                        If ati <> 8 And ati <> 11 Then
                             tank4(ati, Val(str4(0))) = str4(ati)
                         End If
                     Next
