@@ -2,24 +2,25 @@
 ' prices (J13), users (J14), the discount coupon (J17), the order folder and exit (J18).
 Public Class AdminTests
 
-    ' Runs body on the UI thread with the admin menu shown, then puts back the named files (a file
-    ' that was missing is removed again) and every My.Setting as they were, and loads the top
-    ' screen again (into a new settings dialog) so the globals are as they were too.
-    Private Shared Sub WithMenu(files As String(), body As Action(Of Form2))
+    ' Runs body on the UI thread with the admin menu shown, then puts back the files (KeepFiles)
+    ' and every My.Setting as they were, and loads the top screen again (into a new settings
+    ' dialog) so the globals are as they were too.
+    Private Shared Sub WithMenu(body As Action(Of Form2))
         Ui.Run(Sub()
                    Program.Start()
                    Dim s = calbevo.My.MySettings.Default
                    Dim settings = s.Properties.Cast(Of Configuration.SettingsProperty)().ToDictionary(Function(p) p.Name, Function(p) s(p.Name))
-                   Dim saved = files.Select(Function(f) If(File.Exists(f), File.ReadAllBytes(f), Nothing)).ToArray()
                    Dim m = Forms.Form2
                    Program.ShowAndWait(m)
                    Try
-                       body(m)
+                       KeepFiles(Sub()
+                                     Try
+                                         body(m)
+                                     Finally
+                                         If Not m.IsDisposed Then m.Close()
+                                     End Try
+                                 End Sub)
                    Finally
-                       If Not m.IsDisposed Then m.Close()
-                       For i = 0 To files.Length - 1
-                           If saved(i) Is Nothing Then File.Delete(files(i)) Else File.WriteAllBytes(files(i), saved(i))
-                       Next
                        For Each kv In settings : s(kv.Key) = kv.Value : Next
                        s.Save()
                        Forms.Dialog9 = Nothing
@@ -44,7 +45,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub SettingsOpenAsLoadedAndOkKeepsThemAfterARestart()
-        WithMenu({Fl & "tenpojoho.ini", Fl & "setting1.csv"},
+        WithMenu(
                  Sub(m)
                      Dim shown = ""
                      Ui.OnDialog(Of Dialog9)(Sub(d)
@@ -65,7 +66,7 @@ Public Class AdminTests
     <Fact>
     Public Sub SettingsGoToTheLabAndComeBack()
         Dim names = {"cd4.ini", "fsize.csv", "setting1.csv", "tanka4.csv", "tanka4_2.csv", "tanka5.csv", "tenpojoho.ini", "waribiki.ini", "shokidata.csv"}
-        WithMenu({Fl & "waribiki.ini", Fl & "shokidata.csv"},
+        WithMenu(
                  Sub(m)
                      Dim d = Forms.Dialog9
                      Program.ShowAndWait(d)
@@ -93,7 +94,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub AFailedBackupIsMarkedAndNotRestored()
-        WithMenu({Fl & "fsize.csv", Fl & "shokidata.csv"},
+        WithMenu(
                  Sub(m)
                      Dim d = Forms.Dialog9
                      Program.ShowAndWait(d)
@@ -115,7 +116,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub ChannelPricesAreSavedAndReadBackAfterTheRestart()
-        WithMenu({Fl & "tanka4.csv", Fl & "cd4.ini", Fl & "tanka5.csv", Fl & "setting1.csv"},
+        WithMenu(
                  Sub(m)
                      Ui.OnDialog(Of Dialog3)(Sub(d) d.Cancel_Button.PerformClick())
                      m.Button4.PerformClick()
@@ -144,7 +145,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub ThePixelCalculatorFillsTheSelectedChannel()
-        WithMenu({},
+        WithMenu(
                  Sub(m)
                      Dim d = Forms.Dialog7_2
                      Program.ShowAndWait(d)
@@ -165,7 +166,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub TheChosenUserBecomesTheCurrentIdAfterARestart()
-        WithMenu({Fl & "setting1.csv"},
+        WithMenu(
                  Sub(m)
                      Ui.OnDialog(Of Dialog12)(Sub(d)
                                                   d.TextBox10.Text = "T5555"
@@ -200,7 +201,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub TheCouponOfTheMatchingTierIsPrinted()
-        WithMenu({},
+        WithMenu(
                  Sub(m)
                      Dim pct = Coupon(m, "3500")
                      Assert.Contains("次回割引　：10％", pct)
@@ -219,7 +220,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub NoCouponWithoutTheRulesOrTheStoreFile()
-        WithMenu({Fl & "waribiki.ini", Fl & "tenpojoho.ini"},
+        WithMenu(
                  Sub(m)
                      File.Delete(Fl & "waribiki.ini")
                      Forms.Dialog13 = Nothing
@@ -235,7 +236,7 @@ Public Class AdminTests
 
     <Fact>
     Public Sub DiscountRulesAreShownAndWrittenBack()
-        WithMenu({Fl & "waribiki.ini"},
+        WithMenu(
                  Sub(m)
                      Dim shown = ""
                      Ui.OnDialog(Of Dialog13)(Sub(d)
@@ -255,7 +256,7 @@ Public Class AdminTests
     <Fact>
     Public Sub ExitCountsTheUnsentOrdersAndTheFolderOpensInTheExplorer()
         Dim log = "c:\FLINK_DATA\order.log"
-        WithMenu({log},
+        WithMenu(
                  Sub(m)
                      File.WriteAllLines(log, {"未確定,佐藤,001:L/光沢,未送信,2026/12/15 9:30:00,,a,2,1,P", "12,鈴木,001:L/光沢,送信済,2026/12/15 9:30:00,,b,2,1,P", "未確定,山田,003:2L/光沢,未送信,2026/12/15 9:30:00,,c,2,3,P"}, Sjis)
                      Ui.Answer(DialogResult.No)

@@ -162,9 +162,8 @@ Public Class ReceptionTests
 
     <Fact>
     Public Sub OrderConfirmationPricesTheOrder()
-        Ui.Run(Sub()
+        Ui.Run(Sub() KeepFiles(Sub()
                    Dim dir = Photos(3)
-                   Dim saved = If(File.Exists("c:\flinkneo\saitouroku.csv"), File.ReadAllBytes("c:\flinkneo\saitouroku.csv"), Nothing)
                    Try
                        Uketsuke(dir)
                        Dim f1 = Forms.Form1
@@ -187,10 +186,9 @@ Public Class ReceptionTests
                        Assert.Empty(Ui.Unexpected)
                    Finally
                        Forms.Form22.CheckBox1.Checked = False
-                       If saved Is Nothing Then File.Delete("c:\flinkneo\saitouroku.csv") Else File.WriteAllBytes("c:\flinkneo\saitouroku.csv", saved)
                        Shimai(dir)
                    End Try
-               End Sub)
+               End Sub))
     End Sub
 
     <Fact>
@@ -248,9 +246,8 @@ Public Class ReceptionTests
 
     <Fact>
     Public Sub TheCdDiscCount()
-        Ui.Run(Sub()
+        Ui.Run(Sub() KeepFiles(Sub()
                    Program.Start()
-                   Dim saved = If(File.Exists("c:\flinkneo\saitouroku.csv"), File.ReadAllBytes("c:\flinkneo\saitouroku.csv"), Nothing)
                    Dim keep = mode1
                    mode1 = 1
                    Forms.Form22.CheckBox1.Checked = True
@@ -271,8 +268,7 @@ Public Class ReceptionTests
                        Forms.Dialog4_2.DataGridView1.Rows.Clear()
                        Forms.Dialog4_2.DataGridView2.Rows.Clear()
                        Forms.Dialog4_2.DataGridView3.Rows.Clear()
-                       If saved Is Nothing Then File.Delete("c:\flinkneo\saitouroku.csv") Else File.WriteAllBytes("c:\flinkneo\saitouroku.csv", saved)
                    End Try
-               End Sub)
+               End Sub))
     End Sub
 End Class
