@@ -88,8 +88,10 @@ Public Module Ui
             If f.Modal AndAlso f.Visible Then top = f
         Next
         If top Is Nothing Then waited = 0 : Return
-        ' A form is handled from its second tick on, after its Shown handlers have run.
+        ' A form is handled from its second tick on, after its Shown handlers have run (Mono raises
+        ' Shown later than that at times).
         If top IsNot lastTop Then lastTop = top : Return
+        If Not CBool(GetType(Form).GetField("shown_raised", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(top)) Then Return
         If IsMessageBox(top) AndAlso top IsNot lastBox Then
             lastBox = top
             Seen.Add(CStr(top.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(top)))
