@@ -334,6 +334,8 @@ jjj:
                     If UBound(NsizeA, 2) < sizeA Then
                         ReDim Preserve NsizeA(7, sizeA)
                         ReDim Preserve kkeik(sizeA - 1) 'キー保存
+                        ReDim Preserve NsizeAF(sizeA)
+                        ReDim Preserve NsizeAFN(sizeA)
                     End If
                     NsizeA(0, sizeA) = tank4(5, u)
                     NsizeA(1, sizeA) = tank4(6, u)

@@ -235,6 +235,9 @@ Public Class Dialog20
         WindowState = FormWindowState.Minimized
         Dialog5_A.TopMost = True
         Dialog5_A.ShowDialog()
+        ' Under Mono this dialog's own ShowDialog disabled every form with a window, the hidden
+        ' order screen of an earlier order too; the order screen shown for this selection is used.
+        Form1.Enabled = True
 
 
     End Sub

@@ -294,7 +294,6 @@ Partial Class Form1
         Me.Button61.TabIndex = 11
         Me.Button61.Text = "回転"
         Me.Button61.UseVisualStyleBackColor = True
-        Me.Button61.Visible = False
         '
         'RichTextBox1
         '
@@ -422,7 +421,6 @@ Partial Class Form1
         Me.Button62.TabIndex = 25
         Me.Button62.Text = "回転"
         Me.Button62.UseVisualStyleBackColor = True
-        Me.Button62.Visible = False
         '
         'RichTextBox2
         '
@@ -550,7 +548,6 @@ Partial Class Form1
         Me.Button63.TabIndex = 39
         Me.Button63.Text = "回転"
         Me.Button63.UseVisualStyleBackColor = True
-        Me.Button63.Visible = False
         '
         'RichTextBox3
         '
@@ -678,7 +675,6 @@ Partial Class Form1
         Me.Button64.TabIndex = 53
         Me.Button64.Text = "回転"
         Me.Button64.UseVisualStyleBackColor = True
-        Me.Button64.Visible = False
         '
         'RichTextBox4
         '
@@ -806,7 +802,6 @@ Partial Class Form1
         Me.Button65.TabIndex = 67
         Me.Button65.Text = "回転"
         Me.Button65.UseVisualStyleBackColor = True
-        Me.Button65.Visible = False
         '
         'RichTextBox5
         '
@@ -934,7 +929,6 @@ Partial Class Form1
         Me.Button66.TabIndex = 81
         Me.Button66.Text = "回転"
         Me.Button66.UseVisualStyleBackColor = True
-        Me.Button66.Visible = False
         '
         'RichTextBox6
         '
@@ -1062,7 +1056,6 @@ Partial Class Form1
         Me.Button67.TabIndex = 95
         Me.Button67.Text = "回転"
         Me.Button67.UseVisualStyleBackColor = True
-        Me.Button67.Visible = False
         '
         'RichTextBox7
         '
@@ -1190,7 +1183,6 @@ Partial Class Form1
         Me.Button68.TabIndex = 109
         Me.Button68.Text = "回転"
         Me.Button68.UseVisualStyleBackColor = True
-        Me.Button68.Visible = False
         '
         'RichTextBox8
         '
@@ -1318,7 +1310,6 @@ Partial Class Form1
         Me.Button69.TabIndex = 123
         Me.Button69.Text = "回転"
         Me.Button69.UseVisualStyleBackColor = True
-        Me.Button69.Visible = False
         '
         'RichTextBox9
         '
@@ -1446,7 +1437,6 @@ Partial Class Form1
         Me.Button70.TabIndex = 137
         Me.Button70.Text = "回転"
         Me.Button70.UseVisualStyleBackColor = True
-        Me.Button70.Visible = False
         '
         'RichTextBox10
         '
@@ -1593,7 +1583,6 @@ Partial Class Form1
         Me.Button1.Name = "Button1"
         Me.Button1.Size = New System.Drawing.Size(80, 40)
         Me.Button1.TabIndex = 152
-        Me.Button1.Text = "全て１枚"
         Me.Button1.UseVisualStyleBackColor = True
         Me.Button1.Visible = False
         '
@@ -1603,7 +1592,6 @@ Partial Class Form1
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(80, 40)
         Me.Button2.TabIndex = 153
-        Me.Button2.Text = "全て０枚"
         Me.Button2.UseVisualStyleBackColor = True
         Me.Button2.Visible = False
         '
@@ -1613,7 +1601,6 @@ Partial Class Form1
         Me.Button7.Name = "Button7"
         Me.Button7.Size = New System.Drawing.Size(80, 40)
         Me.Button7.TabIndex = 154
-        Me.Button7.Text = "日付全て入れる"
         Me.Button7.UseVisualStyleBackColor = True
         Me.Button7.Visible = False
         '
@@ -1623,7 +1610,6 @@ Partial Class Form1
         Me.Button8.Name = "Button8"
         Me.Button8.Size = New System.Drawing.Size(80, 40)
         Me.Button8.TabIndex = 155
-        Me.Button8.Text = "日付全て外す"
         Me.Button8.UseVisualStyleBackColor = True
         Me.Button8.Visible = False
         '
@@ -1633,7 +1619,6 @@ Partial Class Form1
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(80, 40)
         Me.Button9.TabIndex = 156
-        Me.Button9.Text = "印刷"
         Me.Button9.UseVisualStyleBackColor = True
         Me.Button9.Visible = False
         '
@@ -1643,7 +1628,6 @@ Partial Class Form1
         Me.Button31.Name = "Button31"
         Me.Button31.Size = New System.Drawing.Size(70, 40)
         Me.Button31.TabIndex = 157
-        Me.Button31.Text = "追加読込"
         Me.Button31.UseVisualStyleBackColor = True
         Me.Button31.Visible = False
         '
@@ -1653,7 +1637,6 @@ Partial Class Form1
         Me.Button32.Name = "Button32"
         Me.Button32.Size = New System.Drawing.Size(70, 40)
         Me.Button32.TabIndex = 158
-        Me.Button32.Text = "並べ替え"
         Me.Button32.UseVisualStyleBackColor = True
         Me.Button32.Visible = False
         '
@@ -1663,7 +1646,6 @@ Partial Class Form1
         Me.Button36.Name = "Button36"
         Me.Button36.Size = New System.Drawing.Size(120, 40)
         Me.Button36.TabIndex = 159
-        Me.Button36.Text = "一括サイズ指定"
         Me.Button36.UseVisualStyleBackColor = True
         Me.Button36.Visible = False
         '

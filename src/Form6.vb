@@ -57,6 +57,12 @@ Public Class Form6
         mode1 = 1
         mode10 = 1
         tko = True
+        ' A new customer starts with no coupon and no CD ticks.
+        Form9.CheckBox4.Checked = False
+        Form22.CheckBox1.Checked = False
+        Form22.CheckBox2.Checked = False
+        Form22.CheckBox3.Checked = False
+        Form22.CheckBox5.Checked = False
         ' Form2's CD output hides these three.
         Dialog5_A.Label3.Visible = True
         Dialog5_A.NumericUpDown1.Visible = True

@@ -2489,10 +2489,10 @@ owari:
 
             i = 0
 
-            ' Without matching codes in TextBox3 and TextBox4, more than 10 frames triggers this
-            ' prompt. No limits the load to 10 frames; Yes opens Dialog9 with its other settings
-            ' disabled, and the codes are checked again after it closes.
-            While Dialog9.TextBox3.Text <> Dialog9.TextBox4.Text And jj > 10
+            ' Without a verified code in TextBox4 matching TextBox3, more than 10 frames triggers
+            ' this prompt. No limits the load to 10 frames; Yes opens Dialog9 with its other
+            ' settings disabled, and the codes are checked again after it closes.
+            While (Dialog9.TextBox4.Text = "" Or Dialog9.TextBox3.Text <> Dialog9.TextBox4.Text) And jj > 10
 
                 d88 = MessageBox.Show("ライセンスコードが入力されていないか間違っています。" & vbLf & _
                                 "１０コマまでの初期登録はご利用可能です。" & vbLf & _

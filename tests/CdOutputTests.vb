@@ -49,7 +49,7 @@ Public Class CdOutputTests
         Ui.Run(Sub()
                    Dim dir = ReceptionTests.Photos(12, 2)
                    Program.Start()
-                   Forms.Dialog9.TextBox3.Text = "NOKEY123"
+                   Forms.Dialog9.TextBox3.Text = ""
                    Try
                        Dim files = CdShutsuryoku(dir, "CDT10", DialogResult.No)
                        Assert.StartsWith("ライセンスコードが入力されていないか間違っています。" & vbLf & "１０コマまで", Ui.Seen(0))

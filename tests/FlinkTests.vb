@@ -50,23 +50,51 @@ Public Class FlinkTests
     End Sub
 
     <Fact>
-    Public Sub FileSelectionLoadsThePhotosIntoTheOrderScreenInFLinkMode()
+    Public Sub FileSelectionLoadsThePhotosInFLinkModeAndTheOrderIsSentAtOnce()
         Kept(Sub()
                  Dim dir = Photos(2, False)
+                 Dim no = CInt(File.ReadAllText(Lab("customer/orderno1.csv"))) + 1
+                 Dim state As FormWindowState
+                 ' The order screen of an earlier order, hidden.
+                 Forms.Form1.Show()
+                 Forms.Form1.Hide()
                  InDialog20(Sub(d)
                                 Ui.OnDialog(Of Dialog5_A)(Sub(a)
+                                                              a.NumericUpDown1.Value = 1
                                                               a.GetType().GetMethod("tsuika", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(a, {dir})
                                                               a.OK_Button.PerformClick()
                                                           End Sub)
+                                d.TextBox2.Text = "佐藤 様"
                                 d.Button6.PerformClick()
+                                Assert.Equal(2, mode1)
+                                Assert.Equal(2, mode2)
+                                Assert.True(Forms.Form1.Visible)
+                                Assert.True(Forms.Form1.Enabled)
+                                Assert.Equal("p1.jpg", Forms.Form1.Label1.Text)
+                                Assert.Equal("p2.jpg", iname(1))
+                                ' 注文確認 → OK: Dialog11 sends it at once (発注書印刷 off).
+                                Forms.Form1.TextBox2.Text = "3"
+                                Forms.Dialog9.CheckBox15.Checked = False
+                                Ui.OnDialog(Of Form9)(Sub(f) f.OK_Button.PerformClick())
+                                Ui.OnDialog(Of Dialog4_2)(Sub(k) k.OK_Button.PerformClick())
+                                Forms.Form1.Button33.PerformClick()
+                                state = d.WindowState
                             End Sub)
+                 Forms.Dialog9.CheckBox15.Checked = True
                  Assert.Empty(Ui.Unexpected)
-                 Assert.Equal(2, mode1)
-                 Assert.Equal(2, mode2)
-                 Assert.True(Forms.Form1.Visible)
-                 Assert.Equal("p1.jpg", Forms.Form1.Label1.Text)
-                 Assert.Equal("p2.jpg", iname(1))
-                 Forms.Form1.Hide()
+                 Assert.Empty(Ui.Seen)
+                 Assert.Equal(FormWindowState.Normal, state)
+                 Assert.False(Forms.Form1.Visible)
+                 Dim names = Directory.GetFiles(Lab("T1234pw5678")).Select(Function(p) IO.Path.GetFileName(p)).ToList()
+                 Dim ts = names.Single(Function(n) n.EndsWith("_START.TXT")).Replace("_START.TXT", "")
+                 For Each n In {"_L_光沢_p1.jpg", "_L_光沢_p2.jpg", "_佐藤_様.csv", ".txt", "_END2.TXT"}
+                     Assert.Contains(ts & n, names)
+                 Next
+                 Assert.Contains(no & ",p2.jpg,L,光沢,3,False,メモ：,1,P,2", File.ReadAllText(Lab("T1234pw5678/" & ts & "_佐藤_様.csv"), Sjis))
+                 Dim orders = File.ReadAllText("c:\FLINK_DATA\order.log", Sjis)
+                 Assert.Contains(no & ",佐藤_様,001:L/光沢,送信済,", orders)
+                 Assert.Contains(",," & ts & "_佐藤_様---L_光沢,2,1,P", orders)
+                 Assert.Contains("未処理," & no.ToString("0000") & "," & ts & "_佐藤_様,2,P,001:L/光沢,", File.ReadAllText(Lab("logs/orderlog_T1234.csv"), Sjis))
              End Sub)
     End Sub
 

@@ -47,7 +47,10 @@ Public Class ReceptionTests
         Directory.Delete(dir, True)
     End Sub
 
-    ''' <summary>注文確認 with or without a coupon; the rows of Dialog4_2's total grid as "label=value".</summary>
+    ''' <summary>
+    ''' 注文確認 with or without a coupon, left with キャンセル; the rows of Dialog4_2's total grid
+    ''' as "label=value".
+    ''' </summary>
     Private Shared Function Kakunin(coupon As Boolean, Optional cd As List(Of String) = Nothing) As List(Of String)
         Dim rows As New List(Of String)
         Ui.OnDialog(Of Form9)(Sub(f)
@@ -63,7 +66,7 @@ Public Class ReceptionTests
                                               cd.Add(r.Cells(0).Value & "=" & r.Cells(1).Value)
                                           Next
                                       End If
-                                      d.OK_Button.PerformClick()
+                                      d.Cancel_Button.PerformClick()
                                   End Sub)
         Forms.Form1.Button33.PerformClick()
         Return rows
@@ -183,6 +186,7 @@ Public Class ReceptionTests
                        Dim lines = File.ReadAllLines("c:\flinkneo\saitouroku.csv", Program.Sjis)
                        Assert.Equal(3, lines.Length)
                        Assert.EndsWith("p02.jpg###3###2L###2L###30###False###----.--.--", lines(1))
+                       Assert.True(Forms.Form1.Visible)
                        Assert.Empty(Ui.Unexpected)
                    Finally
                        Forms.Form22.CheckBox1.Checked = False
@@ -270,5 +274,138 @@ Public Class ReceptionTests
                        Forms.Dialog4_2.DataGridView3.Rows.Clear()
                    End Try
                End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub AnOrderOfTwoSizesWaitsInTheHistoryAndOnlyItsOutsourcedPartIsSent()
+        Ui.Run(Sub() KeepFiles(Sub()
+                   Dim dir = Photos(3)
+                   Dim no = CInt(File.ReadAllText(Lab("customer/orderno1.csv"))) + 1
+                   Dim name = Path.GetFileName(dir)
+                   calbevo.My.MySettings.Default.gaichusoku = False
+                   Try
+                       Uketsuke(dir)
+                       ' p02 as 六切, the outsourced size; p01 and p03 stay L.
+                       Forms.Form1.ComboBox2.SelectedIndex = 4
+                       Forms.Form1.RichTextBox2.Text = "メモ：白黒で"
+                       Forms.Form1.RichTextBox11.Text = "連絡事項："
+                       Ui.OnDialog(Of Form9)(Sub(f) f.OK_Button.PerformClick())
+                       Ui.OnDialog(Of Dialog4_2)(Sub(d) d.OK_Button.PerformClick())
+                       Forms.Form1.Button33.PerformClick()
+                       Assert.False(Forms.Form1.Visible)
+                       Dim rows = File.ReadAllLines("c:\FLINK_DATA\order.log", Sjis).Where(Function(l) l.Contains(name)).ToArray()
+                       Assert.Equal(2, rows.Length)
+                       Assert.StartsWith("未確定," & name & ",001:L/光沢 ,未送信,", rows(0))
+                       Assert.StartsWith("未確定," & name & ",005:六切/光沢 ,未送信,", rows(1))
+                       Dim ts = rows(1).Split(","c)(6).Substring(0, 19)
+                       Assert.EndsWith(",," & ts & "_" & name & "---六切_光沢,1,5,P", rows(1))
+                       Assert.Equal({"p01.jpg", "p03.jpg"}, Directory.GetFiles("c:\FLINK_DATA\" & ts & "_" & name & "---L_光沢\DCIM").Select(Function(p) Path.GetFileName(p)))
+
+                       ' 終了 warns of the unsent rows; いいえ opens the history, where the 六切 row
+                       ' waits checked and the L row is kept in the shop. 送信 sends only 六切.
+                       Dim states As String() = Nothing
+                       Dim slip As String = Nothing
+                       Ui.OnDialog(Of Form2)(Sub(f) f.BeginInvoke(Sub()
+                                                                      f.Button7.PerformClick()
+                                                                      f.Close()
+                                                                  End Sub))
+                       Ui.Answer(DialogResult.No)
+                       Ui.OnDialog(Of Dialog11)(Sub(d) d.BeginInvoke(Sub()
+                                                                         states = d.ListView1.Items.Cast(Of ListViewItem).Select(Function(r) r.SubItems(3).Text & r.Checked).ToArray()
+                                                                         Ui.OnDialog(Of Form21)(Sub(f) f.OK_Button.PerformClick())
+                                                                         Ui.Answer(DialogResult.No)
+                                                                         Ui.Answer(DialogResult.OK)
+                                                                         d.Button1.PerformClick()
+                                                                         slip = File.ReadAllText("c:\FLINK_DATA\log\" & ts & "_" & name & ".txt", Sjis)
+                                                                         d.Button12.PerformClick()
+                                                                         d.Button2.PerformClick()
+                                                                         d.OK_Button.PerformClick()
+                                                                     End Sub))
+                       Program.Start().Button5.PerformClick()
+                       Assert.Equal("現像所へ送信していないデータが 2 件あります。" & vbCrLf & "このまま終了しますか？", Ui.Seen(0))
+                       Assert.Equal({"未送信True", "保存中False"}, states)
+                       Assert.Equal("現像所への転送作業完了。", Ui.Seen.Last())
+                       Assert.Empty(Ui.Unexpected)
+                       Dim names = Directory.GetFiles(Lab("T1234pw5678")).Select(Function(p) Path.GetFileName(p)).ToList()
+                       For Each f In {"_START.TXT", "_六切_光沢_p02.jpg", "_" & name & ".csv", ".txt", "_END2.TXT"}
+                           Assert.Contains(ts & f, names)
+                       Next
+                       Assert.DoesNotContain(names, Function(n) n.Contains("p01"))
+                       Dim list = File.ReadAllText(Lab("T1234pw5678/" & ts & "_" & name & ".csv"), Sjis)
+                       Assert.Contains("連絡事項：なし", list)
+                       Assert.Contains(no & ",p02.jpg,六切,光沢,1,False,メモ：白黒で,5,P,1", list)
+                       Assert.Contains(no & ",p03.jpg,L,光沢,1,False,メモ：,1,P,1", list)
+                       Assert.Contains("未処理," & no.ToString("0000") & "," & ts & "_" & name & ",1,P,005:六切/光沢,", File.ReadAllText(Lab("logs/orderlog_T1234.csv"), Sjis))
+                       Assert.Contains("注文番号：" & no.ToString("0000"), slip)
+                       Assert.Contains("│p01.jpg ～ p03.jpg", slip)
+                       ' 削除 took both rows and their folders.
+                       Assert.DoesNotContain(name, File.ReadAllText("c:\FLINK_DATA\order.log", Sjis))
+                       Assert.False(Directory.Exists("c:\FLINK_DATA\" & ts & "_" & name & "---L_光沢"))
+                   Finally
+                       Shimai(dir)
+                   End Try
+               End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub AFinishMovesTheFrameToThatSizesEntryOrIsTakenBack()
+        Ui.Run(Sub() KeepFiles(Sub()
+                   Dim dir = Photos(2)
+                   Try
+                       Uketsuke(dir)
+                       Dim f1 = Forms.Form1
+                       f1.ComboBox13.SelectedItem = "絹目"
+                       Assert.Equal(1, isize(0))
+                       ' 2L has no 絹目: the frame keeps 2L/光沢.
+                       f1.ComboBox2.SelectedIndex = 2
+                       f1.ComboBox14.SelectedItem = "絹目"
+                       Assert.Equal("光沢", f1.ComboBox14.SelectedItem)
+                       Assert.Equal(2, isize(1))
+                       Kakunin(False)
+                       Assert.Equal("L/絹目", Forms.Dialog4_2.DataGridView1.Rows(0).Cells(0).Value)
+                       Assert.Contains("p01.jpg###2###", File.ReadAllText("c:\flinkneo\saitouroku.csv", Sjis))
+                   Finally
+                       Shimai(dir)
+                   End Try
+               End Sub))
+    End Sub
+
+    <Fact>
+    Public Sub TurnTurnsTheThumbnailAndItsCropFrame()
+        Ui.Run(Sub()
+                   Dim dir = Photos(1)
+                   Try
+                       Uketsuke(dir)
+                       Dim f1 = Forms.Form1
+                       Dim yoko = f1.PictureBox1.Image.Size
+                       Assert.True(f1.Button61.Visible)
+                       f1.Button61.PerformClick()
+                       Assert.Equal(New Size(yoko.Height, yoko.Width), f1.PictureBox1.Image.Size)
+                       Assert.Equal(80, igsize(0, 0))
+                       Assert.Equal(2, f1.PictureBox1.Controls.Count)
+                       f1.Button61.PerformClick()
+                       Assert.Equal(yoko, f1.PictureBox1.Image.Size)
+                       Assert.Empty(Ui.Unexpected)
+                   Finally
+                       Shimai(dir)
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheNextCustomerStartsWithNoCouponAndNoCd()
+        Ui.Run(Sub()
+                   Dim dir = Photos(1)
+                   Program.Start()
+                   Forms.Form9.CheckBox4.Checked = True
+                   Forms.Form22.CheckBox1.Checked = True
+                   Try
+                       Uketsuke(dir)
+                       Assert.False(Forms.Form9.CheckBox4.Checked)
+                       Assert.False(Forms.Form22.CheckBox1.Checked)
+                   Finally
+                       Shimai(dir)
+                   End Try
+               End Sub)
     End Sub
 End Class
