@@ -135,6 +135,8 @@ Friend Class Form2
         Dialog5_A.CheckBox1.Visible = False
 
         Form6.tko = False
+        ' Nor an F-Link file selection (Dialog20 sets 2): Dialog5_A's list makes the CD.
+        mode2 = 0
 
         If IO.Directory.Exists("c:\CDMAKER\") = False Then
             IO.Directory.CreateDirectory("c:\CDMAKER\")

@@ -31,6 +31,10 @@ Public Class CdOutputTests
     Public Sub AFolderOfThreePhotosEndsInTheCdFolder()
         Ui.Run(Sub()
                    Dim dir = ReceptionTests.Photos(3)
+                   ' As an F-Link file selection earlier in the session leaves them.
+                   Program.Start()
+                   mode1 = 2
+                   mode2 = 2
                    Try
                        Assert.Equal({"p01.jpg", "p02.jpg", "p03.jpg"}, CdShutsuryoku(dir, "CDT3"))
                        Assert.Equal("ＣＤおよびＤＶＤが見つかりませんでした。接続を確認してください。", Ui.Seen.Single())
