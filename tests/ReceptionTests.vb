@@ -348,6 +348,29 @@ Public Class ReceptionTests
     End Sub
 
     <Fact>
+    Public Sub WithAutoSendOnTheOutsourcedSizeGoesAtOnce()
+        Ui.Run(Sub() KeepFiles(Sub()
+                   Dim dir = Photos(1)
+                   calbevo.My.MySettings.Default.gaichusoku = True
+                   Try
+                       Uketsuke(dir)
+                       Forms.Form1.ComboBox1.SelectedIndex = 4
+                       Ui.OnDialog(Of Form9)(Sub(f) f.OK_Button.PerformClick())
+                       Ui.OnDialog(Of Dialog4_2)(Sub(d) d.OK_Button.PerformClick())
+                       Ui.Answer(DialogResult.No)
+                       Forms.Form1.Button33.PerformClick()
+                       Assert.Equal("発注書を印刷しますか？", Ui.Seen.Single())
+                       Assert.Empty(Ui.Unexpected)
+                       Assert.Contains(",005:六切/光沢,送信済,", File.ReadAllText("c:\FLINK_DATA\order.log", Sjis))
+                       Assert.Contains(Directory.GetFiles(Lab("T1234pw5678")), Function(p) p.EndsWith("_六切_光沢_p01.jpg"))
+                   Finally
+                       calbevo.My.MySettings.Default.gaichusoku = False
+                       Shimai(dir)
+                   End Try
+               End Sub))
+    End Sub
+
+    <Fact>
     Public Sub AFinishMovesTheFrameToThatSizesEntryOrIsTakenBack()
         Ui.Run(Sub() KeepFiles(Sub()
                    Dim dir = Photos(2)
