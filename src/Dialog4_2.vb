@@ -86,6 +86,9 @@ Public Class Dialog4_2
             gaichu = True
             Dialog11.ShowDialog()
             gaichu = False
+            ' Closed inside its Shown by the send, under Mono it would not raise Shown again (and
+            ' not send) on its next opening; the next opening gets a new one.
+            Dialog11.Dispose()
         End If
         If mode1 = 2 Then Dialog20.WindowState = FormWindowState.Normal
     End Sub

@@ -48,10 +48,10 @@ Public Class ReceptionTests
     End Sub
 
     ''' <summary>
-    ''' 注文確認 with or without a coupon, left with キャンセル; the rows of Dialog4_2's total grid
-    ''' as "label=value".
+    ''' 注文確認 with or without a coupon, left with キャンセル (OK when touroku, which registers the
+    ''' order); the rows of Dialog4_2's total grid as "label=value".
     ''' </summary>
-    Private Shared Function Kakunin(coupon As Boolean, Optional cd As List(Of String) = Nothing) As List(Of String)
+    Private Shared Function Kakunin(coupon As Boolean, Optional cd As List(Of String) = Nothing, Optional touroku As Boolean = False) As List(Of String)
         Dim rows As New List(Of String)
         Ui.OnDialog(Of Form9)(Sub(f)
                                   f.CheckBox4.Checked = coupon
@@ -66,7 +66,7 @@ Public Class ReceptionTests
                                               cd.Add(r.Cells(0).Value & "=" & r.Cells(1).Value)
                                           Next
                                       End If
-                                      d.Cancel_Button.PerformClick()
+                                      If touroku Then d.OK_Button.PerformClick() Else d.Cancel_Button.PerformClick()
                                   End Sub)
         Forms.Form1.Button33.PerformClick()
         Return rows
@@ -289,9 +289,7 @@ Public Class ReceptionTests
                        Forms.Form1.ComboBox2.SelectedIndex = 4
                        Forms.Form1.RichTextBox2.Text = "メモ：白黒で"
                        Forms.Form1.RichTextBox11.Text = "連絡事項："
-                       Ui.OnDialog(Of Form9)(Sub(f) f.OK_Button.PerformClick())
-                       Ui.OnDialog(Of Dialog4_2)(Sub(d) d.OK_Button.PerformClick())
-                       Forms.Form1.Button33.PerformClick()
+                       Kakunin(False, touroku:=True)
                        Assert.False(Forms.Form1.Visible)
                        Dim rows = File.ReadAllLines("c:\FLINK_DATA\order.log", Sjis).Where(Function(l) l.Contains(name)).ToArray()
                        Assert.Equal(2, rows.Length)
@@ -348,21 +346,25 @@ Public Class ReceptionTests
     End Sub
 
     <Fact>
-    Public Sub WithAutoSendOnTheOutsourcedSizeGoesAtOnce()
+    Public Sub WithAutoSendOnEachCustomersOutsourcedSizeGoesAtOnce()
         Ui.Run(Sub() KeepFiles(Sub()
                    Dim dir = Photos(1)
                    calbevo.My.MySettings.Default.gaichusoku = True
                    Try
-                       Uketsuke(dir)
-                       Forms.Form1.ComboBox1.SelectedIndex = 4
-                       Ui.OnDialog(Of Form9)(Sub(f) f.OK_Button.PerformClick())
-                       Ui.OnDialog(Of Dialog4_2)(Sub(d) d.OK_Button.PerformClick())
-                       Ui.Answer(DialogResult.No)
-                       Forms.Form1.Button33.PerformClick()
-                       Assert.Equal("発注書を印刷しますか？", Ui.Seen.Single())
+                       For Each customer In {1, 2}
+                           Uketsuke(dir)
+                           Forms.Form1.ComboBox1.SelectedIndex = 4
+                           Ui.OnDialog(Of Form9)(Sub(f) f.OK_Button.PerformClick())
+                           Ui.OnDialog(Of Dialog4_2)(Sub(d) d.OK_Button.PerformClick())
+                           Ui.Answer(DialogResult.No)
+                           Forms.Form1.Button33.PerformClick()
+                           ' The next customer's order, at least a second later.
+                           Threading.Thread.Sleep(1000)
+                       Next
+                       Assert.Equal({"発注書を印刷しますか？", "発注書を印刷しますか？"}, Ui.Seen)
                        Assert.Empty(Ui.Unexpected)
-                       Assert.Contains(",005:六切/光沢,送信済,", File.ReadAllText("c:\FLINK_DATA\order.log", Sjis))
-                       Assert.Contains(Directory.GetFiles(Lab("T1234pw5678")), Function(p) p.EndsWith("_六切_光沢_p01.jpg"))
+                       Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(File.ReadAllText("c:\FLINK_DATA\order.log", Sjis), ",005:六切/光沢,送信済,").Count)
+                       Assert.Equal(2, Directory.GetFiles(Lab("T1234pw5678")).Count(Function(p) p.EndsWith("_六切_光沢_p01.jpg")))
                    Finally
                        calbevo.My.MySettings.Default.gaichusoku = False
                        Shimai(dir)
