@@ -40,10 +40,12 @@ Public Class Dialog4_2
             Dim saigo As String = ""
             For ii = 0 To Dialog1.kazu - 1
                 If imaisu(ii) > 0 And isize(ii) = a - 1 Then
-                    Directory.CreateDirectory(d9t5 & "\" & folder & "\DCIM")
+                    If kosu = 0 Then
+                        Directory.CreateDirectory(d9t5 & "\" & folder & "\DCIM")
+                        saisho = iname(ii)
+                    End If
                     File.Copy(items(ii), d9t5 & "\" & folder & "\DCIM\" & iname(ii), True)
                     risuto = risuto & vbCrLf & "未確定," & iname(ii) & "," & NsizeA(0, a) & "," & NsizeA(1, a) & "," & imaisu(ii) & "," & ihizuke(ii) & "," & ibiko(ii) & "," & NsizeA(6, a) & "," & NsizeA(7, a) & "," & mode1
-                    If kosu = 0 Then saisho = iname(ii)
                     saigo = iname(ii)
                     kosu += 1
                     goukei += imaisu(ii)
