@@ -24,8 +24,9 @@ Public Class Dialog17
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Process1.StartInfo.FileName = "explorer.exe"
-        ' Quoted: Mono splits an unquoted argument like a shell and drops the backslashes.
-        Process1.StartInfo.Arguments = """c:\CDMAKER\" & Form10001.dirname555 & """"
+        ' Quoted: Mono splits an unquoted argument like a shell and drops the backslashes. The
+        ' closing backslash is doubled, so it is not read as escaping the closing quote.
+        Process1.StartInfo.Arguments = """c:\CDMAKER\" & Form10001.dirname555 & "\\"""
 
         'ディレクトリを開く
         Process1.Start()

@@ -1082,6 +1082,7 @@ Public Class Dialog20
 
     Private Sub Dialog20_Shown(sender As Object, e As EventArgs) Handles MyBase.Shown
         RichTextBox1.Text = "連絡事項："
+        Form1.RichTextBox11.Text = RichTextBox1.Text
         TopMost = True
         TopLevel = True
         TextBox1.Text = ""

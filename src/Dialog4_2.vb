@@ -13,8 +13,9 @@ Public Class Dialog4_2
     ''' <summary>
     ''' After OK: registers the priced order in d9t5 as Dialog11, Form17's auto-delete and Form2's
     ''' 終了 read it, in the layout of Dialog20's bulk send. Per ordered size an order.log row
-    ''' (未確定, 未送信) and a folder &lt;time&gt;_&lt;name&gt;---&lt;size&gt;_&lt;finish&gt; whose DCIM holds the
-    ''' size's photos; under log\ the order list (_order2.log) and the slip (.txt). The lab's part
+    ''' (未確定; 未送信, or 保存中 for a counter order's in-house size) and a folder
+    ''' &lt;time&gt;_&lt;name&gt;---&lt;size&gt;_&lt;finish&gt; whose DCIM holds the size's photos; under log\
+    ''' the order list (_order2.log) and the slip (.txt); nothing when no frame is ordered. The lab's part
     ''' goes at once through Dialog11's send for an F-Link selection (mode1 2), and for a counter
     ''' order with outsourced sizes when 外注品を自動送信 is on; then the screen the order started
     ''' from comes back.
@@ -52,10 +53,11 @@ Public Class Dialog4_2
                 End If
             Next
             If kosu > 0 Then
-                gyou = gyou & vbCrLf & "未確定," & namae & "," & Val(NsizeA(6, a)).ToString("000") & ":" & NsizeA(0, a) & "/" & NsizeA(1, a) & " ,未送信," & jikan & ",," & folder & "," & mode1 & "," & NsizeA(6, a) & "," & NsizeA(7, a)
+                gyou = gyou & vbCrLf & "未確定," & namae & "," & Val(NsizeA(6, a)).ToString("000") & ":" & NsizeA(0, a) & "/" & NsizeA(1, a) & " ," & If(mode1 <> 2 And NsizeA(5, a).ToLower <> "true", "保存中", "未送信") & "," & jikan & ",," & folder & "," & mode1 & "," & NsizeA(6, a) & "," & NsizeA(7, a)
                 hyo = hyo & vbCrLf & "│" & haba(saisho & " ～ " & saigo, 48) & "│" & haba(kosu.ToString, 8) & "│" & haba(NsizeA(0, a) & "/" & NsizeA(1, a) & "　計" & goukei & "枚", 64) & "│"
             End If
         Next
+        If gyou = "" Then Exit Sub
 
         ' The slip as Dialog20 lays it out; Dialog11 prints it up to the "∴" that ends its page.
         Dim hacchusho As String = "発　注　書　（控）　　　　注文操作日： " & jikan.ToString("yyyy年MM月dd日　HH時mm分") & "　　注文番号：未確定" & vbCrLf

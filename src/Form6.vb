@@ -57,7 +57,8 @@ Public Class Form6
         mode1 = 1
         mode10 = 1
         tko = True
-        ' A new customer starts with no coupon and no CD ticks.
+        ' A new customer starts with no coupon and no CD ticks, and with an empty order note.
+        Form1.RichTextBox11.Text = "連絡事項："
         Form9.CheckBox4.Checked = False
         Form22.CheckBox1.Checked = False
         Form22.CheckBox2.Checked = False

@@ -288,18 +288,17 @@ Public Class ReceptionTests
                        ' p02 as 六切, the outsourced size; p01 and p03 stay L.
                        Forms.Form1.ComboBox2.SelectedIndex = 4
                        Forms.Form1.RichTextBox2.Text = "メモ：白黒で"
-                       Forms.Form1.RichTextBox11.Text = "連絡事項："
                        Kakunin(False, touroku:=True)
                        Assert.False(Forms.Form1.Visible)
                        Dim rows = File.ReadAllLines("c:\FLINK_DATA\order.log", Sjis).Where(Function(l) l.Contains(name)).ToArray()
                        Assert.Equal(2, rows.Length)
-                       Assert.StartsWith("未確定," & name & ",001:L/光沢 ,未送信,", rows(0))
+                       Assert.StartsWith("未確定," & name & ",001:L/光沢 ,保存中,", rows(0))
                        Assert.StartsWith("未確定," & name & ",005:六切/光沢 ,未送信,", rows(1))
                        Dim ts = rows(1).Split(","c)(6).Substring(0, 19)
                        Assert.EndsWith(",," & ts & "_" & name & "---六切_光沢,1,5,P", rows(1))
                        Assert.Equal({"p01.jpg", "p03.jpg"}, Directory.GetFiles("c:\FLINK_DATA\" & ts & "_" & name & "---L_光沢\DCIM").Select(Function(p) Path.GetFileName(p)))
 
-                       ' 終了 warns of the unsent rows; いいえ opens the history, where the 六切 row
+                       ' 終了 warns of the unsent outsourced row; いいえ opens the history, where the 六切 row
                        ' waits checked and the L row is kept in the shop. 送信 sends only 六切.
                        Dim states As String() = Nothing
                        Dim slip As String = Nothing
@@ -320,7 +319,7 @@ Public Class ReceptionTests
                                                                          d.OK_Button.PerformClick()
                                                                      End Sub))
                        Program.Start().Button5.PerformClick()
-                       Assert.Equal("現像所へ送信していないデータが 2 件あります。" & vbCrLf & "このまま終了しますか？", Ui.Seen(0))
+                       Assert.Equal("現像所へ送信していないデータが 1 件あります。" & vbCrLf & "このまま終了しますか？", Ui.Seen(0))
                        Assert.Equal({"未送信True", "保存中False"}, states)
                        Assert.Equal("現像所への転送作業完了。", Ui.Seen.Last())
                        Assert.Empty(Ui.Unexpected)
@@ -424,10 +423,12 @@ Public Class ReceptionTests
                    Program.Start()
                    Forms.Form9.CheckBox4.Checked = True
                    Forms.Form22.CheckBox1.Checked = True
+                   Forms.Form1.RichTextBox11.Text = "isogi 2 days"
                    Try
                        Uketsuke(dir)
                        Assert.False(Forms.Form9.CheckBox4.Checked)
                        Assert.False(Forms.Form22.CheckBox1.Checked)
+                       Assert.Equal("連絡事項：", Forms.Form1.RichTextBox11.Text)
                    Finally
                        Shimai(dir)
                    End Try
