@@ -25,8 +25,8 @@ Public Class Dialog17
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Process1.StartInfo.FileName = "explorer.exe"
         ' Quoted: Mono splits an unquoted argument like a shell and drops the backslashes. The
-        ' closing backslash is doubled, so it is not read as escaping the closing quote.
-        Process1.StartInfo.Arguments = """c:\CDMAKER\" & Form10001.dirname555 & "\\"""
+        ' path ends in a doubled backslash, which is not read as escaping the closing quote.
+        Process1.StartInfo.Arguments = """" & ("c:\CDMAKER\" & Form10001.dirname555).TrimEnd("\"c) & "\\"""
 
         'ディレクトリを開く
         Process1.Start()

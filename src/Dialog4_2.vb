@@ -21,6 +21,7 @@ Public Class Dialog4_2
     ''' from comes back.
     ''' </summary>
     Public Sub touroku()
+        If Not imaisu.Take(Dialog1.kazu).Any(Function(m) m > 0) Then Exit Sub
         Dim sjis As Encoding = Encoding.GetEncoding("Shift_JIS")
         Dim jikan As DateTime = Now
         Dim ts As String = jikan.ToString("yyyy_MM_dd_HH_mm_ss")
@@ -57,7 +58,6 @@ Public Class Dialog4_2
                 hyo = hyo & vbCrLf & "│" & haba(saisho & " ～ " & saigo, 48) & "│" & haba(kosu.ToString, 8) & "│" & haba(NsizeA(0, a) & "/" & NsizeA(1, a) & "　計" & goukei & "枚", 64) & "│"
             End If
         Next
-        If gyou = "" Then Exit Sub
 
         ' The slip as Dialog20 lays it out; Dialog11 prints it up to the "∴" that ends its page.
         Dim hacchusho As String = "発　注　書　（控）　　　　注文操作日： " & jikan.ToString("yyyy年MM月dd日　HH時mm分") & "　　注文番号：未確定" & vbCrLf
