@@ -235,9 +235,9 @@ Public Class Dialog20
         WindowState = FormWindowState.Minimized
         Dialog5_A.TopMost = True
         Dialog5_A.ShowDialog()
-        ' Under Mono this dialog's own ShowDialog disabled every form with a window, the hidden
-        ' order screen of an earlier order too; the order screen shown for this selection is used.
-        Form1.Enabled = True
+        ' Minimized without a window manager, this dialog stays on screen; from a later opening
+        ' on, its window is newer than the order screen's and would cover it.
+        Form1.BringToFront()
 
 
     End Sub

@@ -13,6 +13,10 @@ Public Class Dialog5_A
         Dim kosu As Integer = ListView1.Items.Count
         botan(False)
         If Form6.tko Or (mode1 = 2 And mode2 = 2) Then
+            ' Under Mono this dialog's own ShowDialog disabled every form with a window, the hidden
+            ' order screen of an earlier order too; it is enabled before main00 shows it, or it
+            ' takes no keyboard focus.
+            Form1.Enabled = True
             Form1.junbi()
             Dialog1.starts = 0
             Dialog1.kazu = 0
