@@ -139,8 +139,8 @@ Public Class Dialog10
         End If
         Cancel_Button = New System.Windows.Forms.Button
         ' Placed one row below the last row of size buttons, as wide as six buttons with their
-        ' gaps.
-        Cancel_Button.SetBounds(Total1, (j + 1) * (96 + 7) + k, 96 * 6 + 6 * 7, 70)
+        ' gaps. After a full row of six, j already counts the next row.
+        Cancel_Button.SetBounds(Total1, (j + If(i = 0, 0, 1)) * (96 + 7) + k, 96 * 6 + 6 * 7, 70)
 
         Cancel_Button.Text = "キャンセル"
 
@@ -148,6 +148,8 @@ Public Class Dialog10
         Cancel_Button.Font = New System.Drawing.Font("MS ゴシック", 12, System.Drawing.FontStyle.Bold)
         Cancel_Button.Name = "Cancel_Button"
         Panel1.Controls.Add(Cancel_Button)
+        ' Escape presses the new button; the form's old one is disposed above.
+        Me.CancelButton = Cancel_Button
 
         ' ssss keeps the size in force on opening so that Cancel can put it back in isize.
         If Form1.watashi1 > -1 Then

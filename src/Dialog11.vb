@@ -172,6 +172,9 @@ jjj:
         Dim stremp2(2, 0) As String
         ReDim cells1(11, 0)
         Dim logonff As Boolean = False
+        If d9t5 = "" Then
+            d9t5 = "C:\FLINK_DATA"
+        End If
 
         If Not File.Exists(d9t5 & "\order.log") Then
             orderlog1 = False
@@ -188,9 +191,6 @@ jjj:
         orderlog1 = True
 
         sentake = 0
-        If d9t5 = "" Then
-            d9t5 = "C:\FLINK_DATA"
-        End If
         Logparser = New FileIO.TextFieldParser(d9t5 & "\order.log", System.Text.Encoding.GetEncoding("Shift_JIS"))
         Logparser.TextFieldType = FileIO.FieldType.Delimited
         Logparser.SetDelimiters(",")
@@ -319,6 +319,7 @@ jjj:
         Dim modekazsu As Integer = 0
         sizeA = 0
         sizeB = 0
+        sizeC = 0
 
 
         modekazsu = Val(mode22)
@@ -479,7 +480,9 @@ jjj:
         '終了チェック
         dalnovelUPDOWN.DOWNCOMMAND(10, "456", serverftp & "logs/" & d6t, offready, "", "", False, netspeed, True)
         If File.Exists(offready) Then
-            offfff = New IO.StreamReader(offready, System.Text.Encoding.GetEncoding("Shift_JIS")).ReadLine
+            Dim offreader As New IO.StreamReader(offready, System.Text.Encoding.GetEncoding("Shift_JIS"))
+            offfff = offreader.ReadLine
+            offreader.Close()
         End If
         If offfff = "on" Then
             Form7.Close()
@@ -616,12 +619,14 @@ jjj:
                         watashi000 = -1
                         dalnovelUPDOWN.DOWNCOMMAND(21, "609", serverftp & "customer/noshutokulog.csv", "c:\flinkneo\noshutokulog.csv", "", "", False, netspeed, True)
 
-                        Dim spsp5 As IO.StreamWriter
-                        spsp5 = New IO.StreamWriter("c:\flinkneo\noshutokulog.csv", True, System.Text.Encoding.GetEncoding("Shift_JIS"))
-                        spsp5.WriteLine(vbCrLf & orderno1.ToString & "," & tempoID)
-                        spsp5.Close()
-                        watashi000 = -1
-                        dalnovelUPDOWN.UPCOMMAND(21, "630", "c:\flinkneo\noshutokulog.csv", serverftp2 & "customer/noshutokulog.csv", serverftp3, serverftp4, False, netspeed, True)
+                        If watashi000 <> 1 Then
+                            Dim spsp5 As IO.StreamWriter
+                            spsp5 = New IO.StreamWriter("c:\flinkneo\noshutokulog.csv", True, System.Text.Encoding.GetEncoding("Shift_JIS"))
+                            spsp5.WriteLine(vbCrLf & orderno1.ToString & "," & tempoID)
+                            spsp5.Close()
+                            watashi000 = -1
+                            dalnovelUPDOWN.UPCOMMAND(21, "630", "c:\flinkneo\noshutokulog.csv", serverftp2 & "customer/noshutokulog.csv", serverftp3, serverftp4, False, netspeed, True)
+                        End If
 
                         Dim itm As String
                         'リストの全てのファイルに対して処理を行う
@@ -945,11 +950,15 @@ jjj:
                         mESU.Clear()
                         mESU.Add("pdir1", d800t)
                         mESU.Add("pdir2", tempoID)
+                        Dim cgitry As Integer = 0
                         While True
                             Try
                                 RestCls4.UploadValues(pimasel, mESU)
                             Catch ex As System.Exception
-                                Continue While
+                                cgitry = cgitry + 1
+                                If cgitry < 5 Then
+                                    Continue While
+                                End If
                             End Try
                             Exit While
                         End While
@@ -1006,6 +1015,7 @@ jjj:
                                 MessageBox.Show("転送エラー。もう一度送信してください。" & vbCrLf & "再度エラーとなる場合はフジカラーへお問い合わせください。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                                 ListView1.Items(u).SubItems(3).Text = "エラー"
                                 ListView1.Items(u).BackColor = Color.Red
+                                Logparser.Dispose()
                                 GoTo lastttt2
                             End If
 
@@ -1249,6 +1259,7 @@ lastttt2:
         If buffer <= 0 Or strprint = "" Or strprint = "∴" Then
             e.HasMorePages = False
             strprint = Form3.RichTextBox15.Text
+            font1.Dispose()
             Exit Sub
         End If
         nextpage = strprint.Substring(0, buffer)
@@ -1270,6 +1281,7 @@ lastttt2:
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
+        font1.Dispose()
     End Sub
 
 
@@ -1377,6 +1389,7 @@ jjj:
                     ListView1.Items(u).Checked = False
                     ListView1.Items(u).SubItems(3).Text = "削除済"
                     ListView1.Items(u).BackColor = Color.DarkGray
+                    cells1(3, Val(ListView1.Items(u).SubItems(11).Text)) = "削除済"
                     'ログ削除
                     d18t = CDate(ListView1.Items(u).SubItems(4).Text)
                     d14t = d18t.ToString("yyyyMMddHHmmss")
@@ -1396,7 +1409,6 @@ jjj:
                     If IO.File.Exists(d10t) Then
                         My.Computer.FileSystem.DeleteFile(d10t)
                     End If
-                    cells1(3, Val(ListView1.Items(u).SubItems(11).Text)) = "削除済"
                 End If
 jjj5:
             End If

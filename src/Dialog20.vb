@@ -70,6 +70,7 @@ Public Class Dialog20
         Dim p As Integer = 0
         sizeA = 0
         sizeB = 0
+        sizeC = 0
 
         shokisize = -1
         For i = 0 To 1999
@@ -159,6 +160,7 @@ Public Class Dialog20
         Dim p As Integer = 0
         sizeA = 0
         sizeB = 0
+        sizeC = 0
         ReDim NsizeA(7, sizeA)
         ReDim kkeik(sizeA)
         ReDim NsizeAF(sizeA)
@@ -271,7 +273,7 @@ Public Class Dialog20
     End Sub
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
 
-        If TextBox3.Text = 0 Or NumericUpDown1.Value = 0 Then
+        If Val(TextBox3.Text) = 0 Or NumericUpDown1.Value = 0 Then
             MessageBox.Show("枚数０枚は転送できません。")
             Exit Sub
         End If
@@ -417,6 +419,9 @@ Public Class Dialog20
             tempfa = tempfa.Replace("'", "_")
             tempfa = tempfa.Replace(" ", "_")
             tempfa = tempfa.Replace("　", "_")
+            For Each c As Char In System.IO.Path.GetInvalidFileNameChars()
+                tempfa = tempfa.Replace(c, "_")
+            Next
             outTime = outTime & "_FA_" & tempfa
             hacchusho2 = d9t5 & "\log\" & outTime & ".txt"
 
@@ -493,23 +498,26 @@ Public Class Dialog20
                 End Try
                 Exit Do
             Loop
-            SW = New System.IO.StreamWriter("c:\flinkneo\noshutokulog.csv", True, System.Text.Encoding.GetEncoding("Shift_JIS"))
-            SW.WriteLine(vbCrLf & ii.ToString & "," & tempoID)
-            SW.Close()
-            'my.Computer.UploadFileでlogFTPへ以下をアップ
+            If xyz < 51 Then
+                SW = New System.IO.StreamWriter("c:\flinkneo\noshutokulog.csv", True, System.Text.Encoding.GetEncoding("Shift_JIS"))
+                SW.WriteLine(vbCrLf & ii.ToString & "," & tempoID)
+                SW.Close()
+                'my.Computer.UploadFileでlogFTPへ以下をアップ
+                xyz = 0
+                Do
+                    Try
+                        My.Computer.Network.UploadFile("c:\flinkneo\noshutokulog.csv", serverftp2 & "customer/noshutokulog.csv", serverftp3, serverftp4, False, netspeed)
+                    Catch ex As Exception
+                        xyz = xyz + 1
+                        If xyz < 51 Then
+                            Continue Do
+                        End If
+                    End Try
+                    Exit Do
+                Loop
+            End If
             xyz = 0
-            Do
-                Try
-                    My.Computer.Network.UploadFile("c:\flinkneo\noshutokulog.csv", serverftp2 & "customer/noshutokulog.csv", serverftp3, serverftp4, False, netspeed)
-                Catch ex As Exception
-                    xyz = xyz + 1
-                    If xyz < 51 Then
-                        Continue Do
-                    End If
-                End Try
-                Exit Do
-            Loop
-            xyz = 0
+            tempo4 = time.ToString("yyyy_MM_dd_HH_mm_ss") & "_START.TXT"
             'flinkFTPへ
             Do
                 Try
@@ -592,6 +600,7 @@ Public Class Dialog20
                     xyz = xyz + 1
                 End If
             Next
+            If Me.DialogResult = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
             stringtempo2 = tempo4
             ToolStripProgressBar1.Value = 100
 
@@ -659,7 +668,7 @@ Public Class Dialog20
             Form3.RichTextBox15.AppendText(vbCrLf & "┌──────────────────────────────────────────────────────────────┐")
             intk = 0
             texta5 = RichTextBox1.Text
-            If texta5 = "" Then texta5 = "連絡事項：なし"
+            If texta5 = "" Or texta5 = "連絡事項：" Then texta5 = "連絡事項：なし"
             texta6 = ""
             Do
                 len2 = System.Text.Encoding.GetEncoding("Shift_JIS").GetByteCount(texta5)
@@ -872,8 +881,6 @@ Public Class Dialog20
                 Try
                     'URLにPOST送信する
                     wc1.UploadValues(execPath1, postDatadd)
-                    'クライアントを破棄する
-                    wc1.Dispose()
                 Catch ex As Exception
                     'エラーの場合
                     xyz = xyz + 1
@@ -883,6 +890,8 @@ Public Class Dialog20
                 End Try
                 Exit Do
             Loop
+            'クライアントを破棄する
+            wc1.Dispose()
             xyz = 0
             Do
                 Try
@@ -894,6 +903,7 @@ Public Class Dialog20
                     If xyz < 51 Then
                         Continue Do
                     End If
+                    MessageBox.Show("インターネット回線接続エラーが起こりました転送作業を中断します。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     Exit Sub
                 End Try
                 Exit Do
@@ -944,6 +954,7 @@ Public Class Dialog20
                 tpc3.Dispose()
                 If xyz = 0 And hitflg = 0 Then
                     MessageBox.Show("転送エラー。もう一度送信してください。" & vbCrLf & "再度エラーとなる場合はフジカラーへお問い合わせください。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                    tpc2.Dispose()
                     Exit Sub
 
                 End If
@@ -1063,7 +1074,9 @@ Public Class Dialog20
 
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Try
-            e.Graphics.DrawString(Form3.RichTextBox15.Text, New Font("ＭＳ ゴシック", 11), Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top)
+            Using slipFont As New Font("ＭＳ ゴシック", 11)
+                e.Graphics.DrawString(Form3.RichTextBox15.Text, slipFont, Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top)
+            End Using
             e.HasMorePages = False
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -1129,7 +1142,7 @@ Public Class Dialog20
 
     Private Sub TextBox3_TextChanged(sender As Object, e As EventArgs) Handles TextBox3.TextChanged
         If IsNumeric(TextBox3.Text) AndAlso TextBox3.Text <> 0 Then
-            NumericUpDown1.Value = TextBox3.Text
+            NumericUpDown1.Value = Math.Min(Math.Max(Val(TextBox3.Text), NumericUpDown1.Minimum), NumericUpDown1.Maximum)
         End If
     End Sub
 End Class

@@ -29,6 +29,9 @@ Public Class Dialog4_2
         For Each c As String In {"/", "\", ",", "$", "&", ChrW(22), "%", "'", " ", "　"}
             namae = namae.Replace(c, "_")
         Next
+        For Each c As Char In IO.Path.GetInvalidFileNameChars()
+            namae = namae.Replace(c, "_")
+        Next
         Dim memo As String = Form1.RichTextBox11.Text
         If memo = "" Or memo = "連絡事項：" Then memo = "連絡事項：なし"
         Dim risuto As String = vbCrLf & memo

@@ -254,8 +254,8 @@ Public Class Dialog7_2
         End If
         Dim cnt, cnt2 As Integer
         Dim selectrow As Integer = -1
-        ' Only the first 300 rows (CH0001–CH0300) are searched and shifted.
-        For cnt = 0 To 299
+        ' Every row is searched; only the first 300 rows (CH0001–CH0300) are shifted.
+        For cnt = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Rows(cnt).Selected = True Then
                 selectrow = cnt
                 Exit For
@@ -271,7 +271,7 @@ Public Class Dialog7_2
                 DataGridView1.Item(cnt2, selectrow).Value = 0
             End If
         Next cnt2
-        If selectrow = 299 Then
+        If selectrow >= 299 Then
             Exit Sub
         End If
 
@@ -300,7 +300,7 @@ Public Class Dialog7_2
         ReDim copy1(12)
         Dim cnt, cnt2 As Integer
         Dim selectrow As Integer = -1
-        For cnt = 0 To 299
+        For cnt = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Rows(cnt).Selected = True Then
                 selectrow = cnt
                 Exit For
@@ -321,7 +321,7 @@ Public Class Dialog7_2
         If DataGridView1.SelectedRows.Count = 0 Then Exit Sub
         Dim cnt, cnt2 As Integer
         Dim selectrow As Integer = -1
-        For cnt = 0 To 299
+        For cnt = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Rows(cnt).Selected = True Then
                 selectrow = cnt
                 Exit For
@@ -345,15 +345,15 @@ Public Class Dialog7_2
         If DataGridView1.SelectedRows.Count = 0 Then Exit Sub
         Dim cnt, cnt2 As Integer
         Dim selectrow As Integer = -1
-        For cnt = 0 To 299
+        For cnt = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Rows(cnt).Selected = True Then
                 selectrow = cnt
                 Exit For
 
             End If
         Next
-        ' On the last row the insert is refused before any warning.
-        If selectrow = 299 Then Exit Sub
+        ' From the last of the 300 rows on, the insert is refused before any warning.
+        If selectrow >= 299 Then Exit Sub
         Dim result As DialogResult = MessageBox.Show("CH300の項目が失われますがよろしいですか？",
           "警告",
           MessageBoxButtons.OKCancel,
@@ -419,7 +419,7 @@ Public Class Dialog7_2
         Dim selectrow As Integer = -1
 
         ReDim copy1(12)
-        For cnt = 0 To 299
+        For cnt = 0 To DataGridView1.Rows.Count - 1
             If DataGridView1.Rows(cnt).Selected = True Then
                 selectrow = cnt
                 Exit For
@@ -436,7 +436,8 @@ Public Class Dialog7_2
             End If
 
         Next cnt2
-        If selectrow = 299 Then
+        PictureBox1.Visible = True
+        If selectrow >= 299 Then
             Exit Sub
         End If
 
@@ -455,7 +456,6 @@ Public Class Dialog7_2
                 End If
             Next cnt2
         Next cnt
-        PictureBox1.Visible = True
         Exit Sub
     End Sub
 
@@ -524,6 +524,7 @@ R1: Try
             If rei > 50 Then
                 MessageBox.Show(ex.Message)
                 System.Windows.Forms.Application.Exit()
+                Exit Sub
             Else
                 GoTo R1
             End If
@@ -531,6 +532,11 @@ R1: Try
         ' relist1 rebuilds the grid first; the loop below then reapplies the same file with a
         ' different rule.
         relist1()
+        For j = 1 To 1999
+            For k = 1 To 4
+                tank4(k, j) = DataGridView1.Item(k, j - 1).Value.ToString
+            Next
+        Next
         If qsssettei = 2 Then
             MessageBox.Show("価格表を更新いたしました。" + vbNewLine + vbNewLine + "フロンティア連携サイズを必ず確認してください。", "価格表更新", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Dialog9.ShowDialog()
@@ -583,6 +589,9 @@ R1: Try
             MyReader.Dispose()
             DataGridView1.Rows.Clear()
             DataGridView2.Rows.Clear()
+            For pp = 0 To UBound(kihon, 2)
+                DataGridView2.Rows.Add(kihon(0, pp).ToString, kihon(1, pp).ToString)
+            Next
             Dim box1 As Boolean = False
             Dim box2 As Boolean = False
             Dim box3 As Boolean = False
@@ -701,8 +710,8 @@ R1: Try
                     End If
                 Next
                 rei = rei + 1
-                ' Column 0 now holds a running count of accepted lines, and that count also marks
-                ' where the cleared tail starts.
+                ' Column 0 now holds a running count of accepted lines; the cleared tail starts
+                ' after that count.
                 tank4(0, row2) = rei.ToString
             End If
             If rei > 1999 Then
@@ -712,8 +721,8 @@ R1: Try
         MyReader1.Dispose()
         DataGridView1.Rows.Clear()
         lastlook = rei
-        ' Rows from the last count onward are cleared: flags to "False", everything else empty.
-        For kk = rei To 1999
+        ' Rows after the last count are cleared: flags to "False", everything else empty.
+        For kk = rei + 1 To 1999
             For k1 = 0 To 4
                 tank4(k1, kk) = "False"
             Next
@@ -728,7 +737,7 @@ R1: Try
         Dim shohin As String = 0
         For j = 1 To 1999
             rei = 0
-            For i = 1 To lastlook - 1
+            For i = 1 To lastlook
                 ' Checkbox flags follow the size key, not the channel number. A size that moved to
                 ' another channel shows the flags last stored at its old channel, found by exact
                 ' match of size name plus face type.
@@ -766,7 +775,7 @@ R1: Try
             DataGridView1.Rows.Add(j.ToString("0000"), box1, box2, box3, box4, tank4(5, j), tank4(6, j), tank4(7, j), tank4(8, j), tank4(9, j), tank4(10, j), tank4(11, j), tank4(12, j))
         Next
         ' Clears the same tail again after the grid is built.
-        For jj = lastlook To 1999
+        For jj = lastlook + 1 To 1999
             For j1 = 0 To 4
                 tank4(j1, jj) = "False"
             Next

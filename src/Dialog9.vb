@@ -45,6 +45,7 @@ Partial Public Class Dialog9
         csvfile.TextFieldType = FieldType.Delimited
         csvfile.SetDelimiters(",")
         Dim fields As String() = csvfile.ReadFields()
+        csvfile.Dispose()
         If fields(0) = "False" Then
             MessageBox.Show("初期設定データが存在しないか壊れています。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -477,6 +478,7 @@ System.Text.Encoding.GetEncoding("Shift_JIS"))
         csvfile.TextFieldType = FieldType.Delimited
         csvfile.SetDelimiters(",")
         Dim fields As String() = csvfile.ReadFields()
+        csvfile.Dispose()
         If fields(0) = "False" Then
             Panel2.Enabled = False
             Exit Sub

@@ -86,15 +86,18 @@ Friend Class Form2
                     ParsesText1.TextFieldType = Microsoft.VisualBasic.FileIO.FieldType.Delimited
                     ParsesText1.SetDelimiters(",") 'Set delimiter to,
                     Dim wdata As Integer = 0
-                    While Not ParsesText1.EndOfData
-                        Dim words As String() = ParsesText1.ReadFields()
-                        ' Every log line needs at least four fields; a shorter line throws
-                        ' IndexOutOfRangeException.
-                        If words(3) = "未送信" Then
-                            wdata += 1
-                        End If
-                    End While
-                    ParsesText1.Dispose()
+                    Try
+                        While Not ParsesText1.EndOfData
+                            Dim words As String() = ParsesText1.ReadFields()
+                            ' Every log line needs at least four fields; a shorter line throws
+                            ' IndexOutOfRangeException.
+                            If words(3) = "未送信" Then
+                                wdata += 1
+                            End If
+                        End While
+                    Finally
+                        ParsesText1.Dispose()
+                    End Try
 
                     ' Any unsent line triggers the prompt; answering No opens Dialog11 and returns
                     ' without exiting.

@@ -89,6 +89,7 @@ Friend Class Form23
         Dim i As Integer = 0
         sizeA = 0
         sizeB = 0
+        sizeC = 0
         shokisize = -1
 
 
@@ -172,6 +173,7 @@ Friend Class Form23
         Dim i As Integer = 0
         sizeA = 0
         sizeB = 0
+        sizeC = 0
         shokisize = -1
 
         For okyaku As Integer = 0 To 300
@@ -390,6 +392,9 @@ System.IO.SearchOption.TopDirectoryOnly)
         enctit = enctit.Replace(Chr(22), "_")
         enctit = enctit.Replace("%", "_")
         enctit = enctit.Replace("'", "_")
+        For Each c As Char In System.IO.Path.GetInvalidFileNameChars()
+            enctit = enctit.Replace(c, "_")
+        Next
 
         datest = datest + "_FA_" + enctit
 
@@ -502,8 +507,7 @@ System.IO.SearchOption.TopDirectoryOnly)
 
                 ' The stop label sets DialogResult to Cancel, and the DoEvents above lets that
                 ' click run. The value is checked once per file before its upload. After Exit For,
-                ' the order list, slip and logs are still built and sent for the files already
-                ' handled.
+                ' the send ends: no order list, slip, end markers or logs make it a whole order.
                 If DialogResult = Windows.Forms.DialogResult.Cancel Then Exit For
 
                 kaisu = 0
@@ -539,6 +543,8 @@ jumpne4:
                 atai = atai + 1
             End If
         Next
+
+        If DialogResult = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
         ' The first and last image names give the "first ～ last" range shown on the slip.
         fmoji2 = filepath
@@ -622,7 +628,7 @@ jumpne7:
         Dim mozi1 As Integer
 
         fstring1 = RichTextBox1.Text
-        If fstring1 = "" Then fstring1 = "連絡事項：なし"
+        If fstring1 = "" Or fstring1 = "連絡事項：" Then fstring1 = "連絡事項：なし"
         fstring2 = ""
 
 春1:
@@ -948,7 +954,9 @@ orderjump4:
         Try
             ' Everything is drawn on one page in a fixed-pitch font, which the byte-based padding
             ' relies on. Text past the page bottom is not printed.
-            e.Graphics.DrawString(Form3.RichTextBox15.Text, New Font("ＭＳ ゴシック", 11), Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top)
+            Using slipFont As New Font("ＭＳ ゴシック", 11)
+                e.Graphics.DrawString(Form3.RichTextBox15.Text, slipFont, Brushes.Black, e.MarginBounds.Left, e.MarginBounds.Top)
+            End Using
             e.HasMorePages = False
         Catch ex As Exception
             System.Windows.Forms.MessageBox.Show(ex.Message)

@@ -26,10 +26,12 @@ Public Class Form25
 
 
         Next
+        On Error GoTo 0
 
         Example_RotateJPEG.hyouji()
         ' hyouji drops the page's crop frames (and with them the frame clicks); FoBaBu draws them.
         Form1.FoBaBu()
+        On Error Resume Next
         Form7.TopMost = True
         On Error GoTo 0
         Me.Close()

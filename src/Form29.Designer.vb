@@ -55,6 +55,7 @@ Partial Class Form29
         '
         Me.TrackBar1.Location = New System.Drawing.Point(548, 4)
         Me.TrackBar1.Maximum = 200
+        Me.TrackBar1.Minimum = 10
         Me.TrackBar1.Name = "TrackBar1"
         Me.TrackBar1.Size = New System.Drawing.Size(201, 45)
         Me.TrackBar1.TabIndex = 10

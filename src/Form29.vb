@@ -61,7 +61,7 @@ Public Class Form29
                 ' anything else for c:\flinkneo.
                 If items(0) = "ALL" Then
                     flgALL = 1
-                    If items.Length > 1 Then
+                    If items.Length > 2 Then
                         If items(1) <> "" Then
                             '-- 格納ディレクトリの指定
 
@@ -87,6 +87,7 @@ Public Class Form29
                                             Continue Do
                                         End If
                                         MessageBox.Show(ex.Message)
+                                        tfp.Dispose()
                                         Exit Sub
                                     End Try
                                     Exit Do
@@ -106,8 +107,8 @@ Public Class Form29
                 ' never seen.
                 If items(0) = tempoID Then
                     flgIDX = 1
-                    If items.Length > 3 Then
-                        If items(1) <> "" Then
+                    If items.Length > 4 Then
+                        If items(3) <> "" Then
                             '-- 格納ディレクトリの指定
 
                             If items(4) = "1" Then
@@ -130,6 +131,7 @@ Public Class Form29
                                             Continue Do
                                         End If
                                         MessageBox.Show(ex.Message)
+                                        tfp.Dispose()
                                         Exit Sub
                                     End Try
                                     Exit Do
@@ -275,7 +277,7 @@ Public Class Form29
     End Sub
 
     Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles TrackBar1.Scroll
-        ' The slider runs 0 to 200, so for example 150 gives a zoom of 1.5.
+        ' The slider runs 10 to 200, so for example 150 gives a zoom of 1.5.
         RichTextBox1.ZoomFactor = TrackBar1.Value / 100
     End Sub
 End Class

@@ -196,6 +196,7 @@ Module Module1
             eps.Param(0) = ep
             '画像を保存する
             inImg.Save(savedir, ie, eps)
+            inImg.Dispose()
         End Sub
         ''' <summary>
         ''' Returns Nothing when no installed encoder has that MIME type.
@@ -243,7 +244,7 @@ Module Module1
                     System.Drawing.Image.FromStream(fs_1, False, False)
                 Dim ind_1 As Integer = Array.IndexOf(img1_1.PropertyIdList, &H501B)
                 If ind_1 = -1 Then
-                    main2(j, System.Drawing.Image.FromStream(System.IO.File.OpenRead(imagefile1), False, False))
+                    main2(j, img1_1)
                 Else
                     Dim bs As Byte() = img1_1.PropertyItems(ind_1).Value
                     ' ImageConverter turns the raw thumbnail bytes into an Image.
@@ -256,11 +257,13 @@ Module Module1
         ''' Thumbnail 164 pixels wide with the height in proportion; 4000 x 3000 gives 164 x 123.
         ''' </summary>
         Public Shared Sub main231(j As Integer, imagefile1 As String)
-            Dim src As Image = System.Drawing.Image.FromStream(System.IO.File.OpenRead(imagefile1), False, False)
+            Dim srcstream As System.IO.Stream = System.IO.File.OpenRead(imagefile1)
+            Dim src As Image = System.Drawing.Image.FromStream(srcstream, False, False)
             Dim mg As Double = 164 / src.Width
             Dim i = src.GetThumbnailImage(CInt(164), CInt(src.Height * mg), New Image.GetThumbnailImageAbort(AddressOf dummy), IntPtr.Zero)
             iviewimage(j) = i
             src.Dispose()
+            srcstream.Close()
         End Sub
         ''' <summary>
         ''' Draws a thumbnail 164 pixels wide with the height in proportion; 3000 x 4000 gives 164 x
@@ -278,8 +281,10 @@ Module Module1
         ''' </summary>
         Public Shared Sub main2_makecd(j As Integer, imagefile1 As String, chousei As Integer)
             Dim hd As Image
+            Dim hdstream As System.IO.Stream = Nothing
             On Error GoTo err
-            hd = System.Drawing.Image.FromStream(System.IO.File.OpenRead(imagefile1), False, False)
+            hdstream = System.IO.File.OpenRead(imagefile1)
+            hd = System.Drawing.Image.FromStream(hdstream, False, False)
 retry:
             Dim mg As Double
             If hd.Width > hd.Height Then
@@ -290,11 +295,14 @@ retry:
             Dim i As Image = CreateThumnail2(hd, CInt(hd.Width * mg), CInt(hd.Height * mg), InterpolationMode.Low)
             iviewimage(j) = i
             hd.Dispose()
+            hdstream.Close()
             GoTo 1000
 err:
             ' If the placeholder cannot be opened either, the error raised inside this handler
             ' propagates to the caller.
-            hd = System.Drawing.Image.FromStream(System.IO.File.OpenRead("c:\flinkneo\errimage1.jpg"), False, False)
+            If hdstream IsNot Nothing Then hdstream.Close()
+            hdstream = System.IO.File.OpenRead("c:\flinkneo\errimage1.jpg")
+            hd = System.Drawing.Image.FromStream(hdstream, False, False)
             rderr += 1
             otems(j) = "error"
             GoTo retry
@@ -307,7 +315,8 @@ err:
         ''' so the value passed in is never read.
         ''' </summary>
         Public Shared Sub main10(i As Integer, imagefile1 As String, imagefile2 As String, sized As String)
-            Dim orig As Image = System.Drawing.Image.FromStream(System.IO.File.OpenRead(imagefile1), False, False)
+            Dim origstream As System.IO.Stream = System.IO.File.OpenRead(imagefile1)
+            Dim orig As Image = System.Drawing.Image.FromStream(origstream, False, False)
             Dim i1 As InterpolationMode = InterpolationMode.HighQualityBicubic
             Dim mg1 As Integer
             Dim mg2 As Integer
@@ -345,8 +354,10 @@ err:
             ' throws ArgumentException.
             Dim small As Image = CreateThumnail2(orig, mg1, mg2, i1)
             orig.Dispose()
+            origstream.Close()
             'ファイルに保存する
             small.Save(imagefile2, System.Drawing.Imaging.ImageFormat.Jpeg)
+            small.Dispose()
         End Sub
         ''' <summary>
         ''' Fits the image into the 165 x 127 preview box and centres a print frame with aspect
@@ -1903,13 +1914,13 @@ err:
                                     idate(inn) = "トリミング済" & idate(inn)
                                 End If
                                 If imaisu1 > 0 Then imaisu(inn) = imaisu1 Else imaisu(inn) = shokimaisu
-                                ' The first time a default quantity applies, earlier frames are
-                                ' back-filled with shokimaisu. The running subetemaisu here only
+                                ' The first time a default quantity applies, earlier frames other
+                                ' than error frames (-1) are back-filled with shokimaisu. The running subetemaisu here only
                                 ' feeds the live label; it is recomputed from imaisu after the
                                 ' loop.
                                 If order1 = False And shokimaisu > 0 Then
                                     For a25 = 0 To inn - 1
-                                        imaisu(a25) = shokimaisu
+                                        If imaisu(a25) <> -1 Then imaisu(a25) = shokimaisu
                                         subetemaisu = subetemaisu + 1
                                     Next
                                     order1 = True
@@ -1959,7 +1970,9 @@ err:
                                 If d9ch4 = False Then
                                     main232(inn, items(inn))
                                 Else
-                                    main2(inn, System.Drawing.Image.FromStream(System.IO.File.OpenRead(items(inn)), False, False))
+                                    Using fullstream As System.IO.Stream = System.IO.File.OpenRead(items(inn)), fullimage As Image = System.Drawing.Image.FromStream(fullstream, False, False)
+                                        main2(inn, fullimage)
+                                    End Using
                                 End If
                                 ' A size whose NsizeA row 3 is 0 turns off the lazy dimension
                                 ' measurement in the hyouji routines for this frame.
@@ -2094,7 +2107,9 @@ k1:
                     isize(inn) = 1
                     ihizuke(inn) = False
                     ikaizoudo(inn) = False
-                    main2(inn, System.Drawing.Image.FromStream(System.IO.File.OpenRead(items(inn)), False, False))
+                    Using errstream As System.IO.Stream = System.IO.File.OpenRead(items(inn)), errimage As Image = System.Drawing.Image.FromStream(errstream, False, False)
+                        main2(inn, errimage)
+                    End Using
                     irote(inn) = 0
                     itolim(inn) = False
                     igsize(0, inn) = 0
@@ -2343,7 +2358,6 @@ owari:
                     '文字列を日時に変換する
                     jj1 = DateTime.ParseExact(gds, _
                                               "yyyy:MM:dd HH:mm:ss", Nothing)
-                    originalBitmap.Dispose()
                     If jj1 <> Nothing Then
                         idate(i) = DateTime.Parse(jj1).ToString("yyyy.MM.dd")
                     Else
@@ -2352,6 +2366,7 @@ owari:
                     Exit For
                 End If
             Next
+            originalBitmap.Dispose()
             ' A file without the date tag leaves idate(i) as it was; the placeholder only replaces
             ' an empty value.
             If idate(i) = "" Then idate(i) = "----.--.--"
@@ -2374,7 +2389,6 @@ owari:
                     '文字列を日時に変換する
                     jj1 = DateTime.ParseExact(gds, _
                                               "yyyy:MM:dd HH:mm:ss", Nothing)
-                    originalBitmap.Dispose()
                     If jj1 <> Nothing Then
                         ctime = DateTime.Parse(jj1).ToString("yyyy.MM.dd.HH.mm.ss")
                     Else
@@ -2383,14 +2397,15 @@ owari:
                     Exit For
                 End If
             Next
+            originalBitmap.Dispose()
             If ctime = "" Then ctime = "----.--.--.--.--.--"
             On Error GoTo 0
             Return ctime
         End Function
         ''' <summary>
         ''' Reads the EXIF orientation tag (0x112, type 3 = SHORT) and stores it as quarter turns in
-        ''' irote(i). Values 1 and 5 give 0, 2 and 6 give 1 (90°), 3 and 7 give 2 (180°), and 4 and
-        ''' 8 give 3 (270°). No flip is applied for any value. irote0(i) keeps the same number after
+        ''' irote(i). Values 1 and 2 give 0, 5 and 6 give 1 (90°), 3 and 4 give 2 (180°), and 7 and
+        ''' 8 give 3 (270°); 2, 4, 5 and 7 also mirror the image, and no flip is applied for them. irote0(i) keeps the same number after
         ''' the hyouji routines clear irote, so tateyoko2 can still swap width and height for 1 and
         ''' 3.
         ''' </summary>
@@ -2406,28 +2421,29 @@ owari:
             For Each prop In originalBitmap1.PropertyItems
                 If prop.Id = &H112 And prop.Type = 3 Then
                     gds = prop.Value(0)
-                    If gds = 1 Or gds = 5 Then
+                    If gds = 1 Or gds = 2 Then
                         irote(i) = 0
                         irote0(i) = irote(i)
                         Exit For
                     End If
-                    If gds = 2 Or gds = 6 Then
+                    If gds = 5 Or gds = 6 Then
                         irote(i) = 1
                         irote0(i) = irote(i)
                         Exit For
                     End If
-                    If gds = 3 Or gds = 7 Then
+                    If gds = 3 Or gds = 4 Then
                         irote(i) = 2
                         irote0(i) = irote(i)
                         Exit For
                     End If
-                    If gds = 4 Or gds = 8 Then
+                    If gds = 7 Or gds = 8 Then
                         irote(i) = 3
                         irote0(i) = irote(i)
                         Exit For
                     End If
                 End If
             Next
+            originalBitmap1.Dispose()
             On Error GoTo 0
         End Sub
         ''' <summary>
@@ -2642,7 +2658,7 @@ err:
                 items(inn) = ""
                 iviewimage(inn) = Nothing
 
-                GoTo retry
+                Resume retry
 
 1000:
             Next

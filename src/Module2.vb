@@ -352,6 +352,9 @@ Module Module2
 
         MyParser.TextFieldType = Microsoft.VisualBasic.FileIO.FieldType.Delimited
         MyParser.SetDelimiters(",")
+        ' A statement that fails in a line is skipped and the reading goes on, so the file is
+        ' always closed.
+        On Error Resume Next
 
 L1:
         Do While Not MyParser.EndOfData

@@ -83,8 +83,8 @@ Module Module3
                     End If
                 End If
             Next
-            If brm = 1 Then
-                Form10001.ComboBox1.SelectedIndex = 0
+            If brm > 0 Then
+                Form10001.ComboBox1.SelectedIndex = brm - 1
             End If
 
             ' When there are several drives and none matches sd, the first entry is selected after

@@ -575,6 +575,9 @@ ek1:
         If CheckBox1.Checked Then
             My.Settings.f17ch1 = True
             My.Settings.Save()
+        Else
+            My.Settings.f17ch1 = False
+            My.Settings.Save()
         End If
 
     End Sub
@@ -789,6 +792,8 @@ ek1:
 
             If str11.Length > 14 Then
                 Dialog9.TextBox6.Text = str11(14)
+            End If
+            If str11.Length > 15 Then
                 Dialog9.CheckBox5.Checked = str11(15)
             End If
 

@@ -167,6 +167,52 @@ Public Class FlinkTests
              End Sub)
     End Sub
 
+    <Fact>
+    Public Sub AnEmptyCountAStopAndAMissingServerListEndTheSendUnlogged()
+        Kept(Sub()
+                 Dim dir = Photos(2, False)
+                 Dim log = Function() If(File.Exists("c:\FLINK_DATA\order.log"), File.ReadAllText("c:\FLINK_DATA\order.log", Sjis), "")
+                 Dim orders = log()
+                 InDialog20(Sub(d)
+                                d.Button5.PerformClick()
+                                d.TextBox1.Text = dir
+                                d.TextBox3.Text = "20000"
+                                Assert.Equal(10000D, d.NumericUpDown1.Value)
+                                d.TextBox3.Text = ""
+                                Ui.Answer(DialogResult.OK)
+                                d.Button2.PerformClick()
+                                d.TextBox3.Text = "1"
+                            End Sub)
+                 Assert.Equal("枚数０枚は転送できません。", Ui.Seen.Last())
+                 ' 中止 pressed while the confirmation is up: the upload stops before the first photo.
+                 InDialog20(Sub(d)
+                                Ui.OnDialog(Of Form)(Sub(box)
+                                                         d.DialogResult = DialogResult.Cancel
+                                                         box.DialogResult = DialogResult.OK
+                                                     End Sub)
+                                d.Button5.PerformClick()
+                                d.TextBox1.Text = dir
+                                d.Button2.PerformClick()
+                            End Sub)
+                 Dim names = Directory.GetFiles(Lab("T1234pw5678")).Select(Function(p) IO.Path.GetFileName(p)).ToList()
+                 Assert.Single(names, Function(n) n.EndsWith("_START.TXT"))
+                 Assert.DoesNotContain(names, Function(n) n.EndsWith("_END2.TXT") Or n.EndsWith(".jpg"))
+                 ' The lab's listing CGI cannot write its list, so there is none to check the upload.
+                 Directory.CreateDirectory(Lab("output.csv"))
+                 InDialog20(Sub(d)
+                                Ui.Answer(DialogResult.OK)
+                                Ui.Answer(DialogResult.OK)
+                                Ui.Answer(DialogResult.OK)
+                                d.Button5.PerformClick()
+                                d.TextBox1.Text = dir
+                                d.Button2.PerformClick()
+                            End Sub)
+                 Assert.Equal("インターネット回線接続エラーが起こりました転送作業を中断します。", Ui.Seen.Last())
+                 Assert.Equal(orders, log())
+                 Assert.Empty(Ui.Unexpected)
+             End Sub)
+    End Sub
+
     ' Bulk mode, the folder, 転送開始 (its message box answered OK); returns the transfer log.
     Private Shared Function Send(d As Dialog20, dir As String, Optional subfolders As Boolean = True) As String
         Ui.Answer(DialogResult.OK)

@@ -139,6 +139,21 @@ Public Class OrderHistoryTests
              End Sub)
     End Sub
 
+    <Fact>
+    Public Sub WithNoDataFolderSetTheOrdersInTheDefaultFolderAreListed()
+        Kept(Sub()
+                 File.AppendAllText("c:\FLINK_DATA\order.log", "未確定,木村,001:L/光沢,未送信," & Day.AddSeconds(36000) & ",,x---L_光沢,2,1,P" & vbCrLf, Sjis)
+                 Dim folder = d9t5
+                 d9t5 = ""
+                 Try
+                     InDialog11(Sub(d) Assert.Contains(d.ListView1.Items.Cast(Of ListViewItem)(), Function(r) r.SubItems(1).Text = "木村"))
+                 Finally
+                     d9t5 = folder
+                 End Try
+                 Assert.Empty(Ui.Unexpected)
+             End Sub)
+    End Sub
+
     ' Opens Dialog11 as a user does (top screen 管理画面, Form2 注文履歴確認), runs body in it and
     ' closes it with とじる unless 中止 closed it.
     Private Shared Sub InDialog11(body As Action(Of Dialog11))

@@ -156,6 +156,11 @@ Public Class ReceptionTests
                        Assert.Equal("2L", f1.ComboBox2.Text)
                        Assert.Equal(1, imaisu(1))
                        Assert.Equal(2, f1.PictureBox2.Controls.Count)
+                       ' Escape in the size dialog leaves the size as it was.
+                       Ui.OnDialog(Of Dialog10)(Sub(d) d.GetType().GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(d, {Keys.Escape}))
+                       f1.m2_Click(frame, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+                       f1.PictureBox2_Click(frame, New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+                       Assert.Equal(2, isize(1))
                        Assert.Empty(Ui.Unexpected)
                    Finally
                        Shimai(dir)

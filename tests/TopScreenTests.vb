@@ -60,6 +60,35 @@ Public Class TopScreenTests
     End Sub
 
     <Fact>
+    Public Sub AStoreFileOfFifteenFieldsIsReadAndUncheckingTheCounterStartIsKept()
+        Ui.Run(Sub()
+                   Dim f = Program.Start()
+                   Dim store = File.ReadAllBytes("c:\flinkneo\tenpojoho.ini")
+                   Dim s = calbevo.My.MySettings.Default
+                   Try
+                       f.CheckBox1.Checked = True
+                       f.CheckBox1.Checked = False
+                       s.Reload()
+                       Assert.False(s.f17ch1)
+                       Dim fields = File.ReadAllText("c:\flinkneo\tenpojoho.ini", Sjis).Trim().Split(","c).Take(15).ToArray()
+                       fields(14) = "十五項目の店"
+                       File.WriteAllText("c:\flinkneo\tenpojoho.ini", String.Join(",", fields) & vbCrLf, Sjis)
+                       Dim g As New Form17
+                       Program.ShowAndWait(g)
+                       Assert.Equal("十五項目の店", Forms.Dialog31.TextBox2.Text)
+                       Assert.Empty(Ui.Unexpected)
+                       g.Dispose()
+                   Finally
+                       File.WriteAllBytes("c:\flinkneo\tenpojoho.ini", store)
+                       s.f17ch1 = False : s.Save()
+                       Dim again As New Form17
+                       Program.ShowAndWait(again)
+                       again.Dispose()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheRemovalFlagRunsTheSafeRemovalToolOnce()
         Ui.Run(Sub()
                    Program.Start()
@@ -85,6 +114,33 @@ Public Class TopScreenTests
                    f.Button6.PerformClick()
                    Assert.True(File.Exists("c:\flinkneo\tenpu_T1234.txt"))
                    Assert.Empty(Ui.Unexpected)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub NoticeRowsShortOfAColumnOrOfTheFileNameStillShowTheNotices()
+        Ui.Run(Sub()
+                   Dim f = Program.Start()
+                   Dim notices = File.ReadAllBytes(Lab("customer/oshirase/oshirase.csv"))
+                   Try
+                       For Each rows In {"ALL,tenpu_ALL.txt" & vbCrLf & "T1234,お知らせ,2025/01/01,tenpu_T1234.txt,0",
+                                         "ALL,tenpu_ALL.txt,0" & vbCrLf & "T1234,お知らせ,2025/01/01,tenpu_T1234.txt",
+                                         "ALL,tenpu_ALL.txt,0" & vbCrLf & "T1234,お知らせ,2025/01/01,,0"}
+                           File.WriteAllText(Lab("customer/oshirase/oshirase.csv"), rows & vbCrLf, Sjis)
+                           Dim text As String = Nothing
+                           Ui.OnDialog(Of Form29)(Sub(d)
+                                                       text = d.RichTextBox1.Text
+                                                       d.Button1.PerformClick()
+                                                   End Sub)
+                           f.Button6.PerformClick()
+                           Assert.Contains("全店", text)
+                           Assert.Contains("テスト写真店", text)
+                       Next
+                       Assert.Empty(Ui.Seen)
+                       Assert.Empty(Ui.Unexpected)
+                   Finally
+                       File.WriteAllBytes(Lab("customer/oshirase/oshirase.csv"), notices)
+                   End Try
                End Sub)
     End Sub
 
