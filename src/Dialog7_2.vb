@@ -532,6 +532,7 @@ R1: Try
         ' relist1 rebuilds the grid first; the loop below then reapplies the same file with a
         ' different rule.
         relist1()
+        ' The flags relist1 found by size key go into tank4, which the grid below is rebuilt from.
         For j = 1 To 1999
             For k = 1 To 4
                 tank4(k, j) = DataGridView1.Item(k, j - 1).Value.ToString

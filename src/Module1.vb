@@ -1915,9 +1915,9 @@ err:
                                 End If
                                 If imaisu1 > 0 Then imaisu(inn) = imaisu1 Else imaisu(inn) = shokimaisu
                                 ' The first time a default quantity applies, earlier frames other
-                                ' than error frames (-1) are back-filled with shokimaisu. The running subetemaisu here only
-                                ' feeds the live label; it is recomputed from imaisu after the
-                                ' loop.
+                                ' than error frames (-1) are back-filled with shokimaisu. The
+                                ' running subetemaisu here only feeds the live label; it is
+                                ' recomputed from imaisu after the loop.
                                 If order1 = False And shokimaisu > 0 Then
                                     For a25 = 0 To inn - 1
                                         If imaisu(a25) <> -1 Then imaisu(a25) = shokimaisu
@@ -2405,9 +2405,9 @@ owari:
         ''' <summary>
         ''' Reads the EXIF orientation tag (0x112, type 3 = SHORT) and stores it as quarter turns in
         ''' irote(i). Values 1 and 2 give 0, 5 and 6 give 1 (90°), 3 and 4 give 2 (180°), and 7 and
-        ''' 8 give 3 (270°); 2, 4, 5 and 7 also mirror the image, and no flip is applied for them. irote0(i) keeps the same number after
-        ''' the hyouji routines clear irote, so tateyoko2 can still swap width and height for 1 and
-        ''' 3.
+        ''' 8 give 3 (270°); 2, 4, 5 and 7 also mirror the image, and no flip is applied for them.
+        ''' irote0(i) keeps the same number after the hyouji routines clear irote, so tateyoko2 can
+        ''' still swap width and height for 1 and 3.
         ''' </summary>
         Public Shared Sub shotdate2(ByVal i As Integer, ByVal loaddirectry As String)
             On Error Resume Next
