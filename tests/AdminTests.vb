@@ -1,5 +1,5 @@
-' The admin menu Form2: settings, their backup on the lab and the discount rules (J12), channel
-' prices (J13), users (J14), the discount coupon (J17), the order folder and exit (J18).
+' The admin menu Form2: settings, their backup on the lab and the discount rules, channel
+' prices, users, the discount coupon, the order folder and exit.
 Public Class AdminTests
 
     ' Runs body on the UI thread with the admin menu shown, then puts back the files (KeepFiles)

@@ -1,4 +1,4 @@
-' CD/INDEX output (J16): 管理画面 → Form2 CD/INDEX 出力 → Dialog5_A in CD mode → main_CDMAKE →
+' CD/INDEX output: 管理画面 → Form2 CD/INDEX 出力 → Dialog5_A in CD mode → main_CDMAKE →
 ' Form10001 (no CD drive here: Test.Main3's message) → c:\CDMAKER\<folder> → Dialog17 → explorer.
 Public Class CdOutputTests
 

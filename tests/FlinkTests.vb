@@ -1,5 +1,5 @@
 ' F-Link sending from Dialog20 (opened by the top screen's F-Link-Neo button): the bulk folder
-' send (J9) with its slip print, the file-selection send (J10), the security login (J11) and the
+' send with its slip print, the file-selection send, the security login and the
 ' send's error paths (no ID, server closed, no photos, refused upload).
 Public Class FlinkTests
 

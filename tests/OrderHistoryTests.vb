@@ -1,4 +1,4 @@
-' The order history Dialog11 (top screen 管理画面 → Form2 注文履歴確認, J15) on orders laid out as
+' The order history Dialog11 (top screen 管理画面 → Form2 注文履歴確認) on orders laid out as
 ' a reception leaves them: the list, the check helpers and filters, the send of outsourced orders
 ' to the lab stand-in with the slip print or preview, 中止, 削除, 内容確認, とじる, and the send's
 ' error paths.

@@ -1,5 +1,5 @@
-' Counter reception behind the licence check: 店頭受付 refused (J5), photos loaded through Form6
-' and Dialog5_A (J6), the order screen Form1 (J7) and 注文確認's prices (J8), with the rules they
+' Counter reception behind the licence check: 店頭受付 refused, photos loaded through Form6
+' and Dialog5_A, the order screen Form1 and 注文確認's prices, with the rules they
 ' rest on. Shipped prices: L 30, 2L 80, KG 40 yen; base fee 100 yen up to 1000 yen; CD 500 yen,
 ' extra disc 300 yen; 10% off from 3000 yen with a coupon; tax 10% (setting1.csv).
 Public Class ReceptionTests

@@ -1,5 +1,5 @@
-' The top screen (Form17): start-up with the lab server stand-in (J1), the notices (J2), the
-' upgrade page (J3), the web/pro program buttons (J4) and the maintenance dialog and quit (J19).
+' The top screen (Form17): start-up with the lab server stand-in, the notices, the
+' upgrade page, the web/pro program buttons and the maintenance dialog and quit.
 Public Class TopScreenTests
 
     <Fact>
