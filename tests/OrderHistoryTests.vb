@@ -4,8 +4,8 @@
 ' error paths.
 Public Class OrderHistoryTests
     Private Shared ReadOnly Day As Date = Today
-    Private Shared ReadOnly A As String = Day.ToString("yyyy_MM_dd") & "_15_10_20"
-    Private Shared ReadOnly B As String = Day.ToString("yyyy_MM_dd") & "_14_05_07"
+    Private Shared ReadOnly YamadaTime As String = Day.ToString("yyyy_MM_dd") & "_15_10_20"
+    Private Shared ReadOnly SatoTime As String = Day.ToString("yyyy_MM_dd") & "_14_05_07"
 
     <Fact>
     Public Sub SendingTwoOrdersLandsThemOnTheLabMarksThemSentAndPrintsTheSlips()
@@ -28,21 +28,21 @@ Public Class OrderHistoryTests
                  Assert.Empty(Ui.Unexpected)
                  Assert.Equal((n + 2).ToString(), File.ReadAllText(Lab("customer/orderno1.csv")))
                  Dim names = Directory.GetFiles(Lab("T1234pw5678")).Select(Function(p) IO.Path.GetFileName(p))
-                 For Each f In {B & "_START.TXT", B & "_2L_光沢_c.jpg", B & "_L_光沢_d.jpg", B & "_佐藤.csv", B & ".txt", B & "_END2.TXT",
-                                A & "_START.TXT", A & "_六切_光沢_a.jpg", A & "_山田.csv", A & ".txt", A & "_END2.TXT"}
+                 For Each f In {SatoTime & "_START.TXT", SatoTime & "_2L_光沢_c.jpg", SatoTime & "_L_光沢_d.jpg", SatoTime & "_佐藤.csv", SatoTime & ".txt", SatoTime & "_END2.TXT",
+                                YamadaTime & "_START.TXT", YamadaTime & "_六切_光沢_a.jpg", YamadaTime & "_山田.csv", YamadaTime & ".txt", YamadaTime & "_END2.TXT"}
                      Assert.Contains(f, names)
                  Next
-                 Using shrunk As New Bitmap(Lab("T1234pw5678/" & A & "_六切_光沢_a.jpg"))
+                 Using shrunk As New Bitmap(Lab("T1234pw5678/" & YamadaTime & "_六切_光沢_a.jpg"))
                      Assert.Equal(CInt(203 / 25.4 * 300), shrunk.Height)
                  End Using
-                 Assert.Contains(n + 2 & ",山田,写真,1", File.ReadAllText(Lab("T1234pw5678/" & A & "_山田.csv"), Sjis))
+                 Assert.Contains(n + 2 & ",山田,写真,1", File.ReadAllText(Lab("T1234pw5678/" & YamadaTime & "_山田.csv"), Sjis))
                  Dim labLog = File.ReadAllText(Lab("logs/orderlog_T1234.csv"), Sjis)
-                 Assert.Contains("未処理," & (n + 1).ToString("0000") & "," & B & "_佐藤,2,P,001:L/光沢,", labLog)
-                 Assert.Contains("未処理," & (n + 2).ToString("0000") & "," & A & "_山田,1,P,005:六切/光沢,", labLog)
+                 Assert.Contains("未処理," & (n + 1).ToString("0000") & "," & SatoTime & "_佐藤,2,P,001:L/光沢,", labLog)
+                 Assert.Contains("未処理," & (n + 2).ToString("0000") & "," & YamadaTime & "_山田,1,P,005:六切/光沢,", labLog)
                  Dim orders = File.ReadAllText("c:\FLINK_DATA\order.log", Sjis)
                  Assert.Contains(n + 1 & ",佐藤,001:L/光沢,送信済,", orders)
                  Assert.Contains(n + 2 & ",山田,005:六切/光沢,送信済,", orders)
-                 Assert.Contains("注文番号：" & (n + 2).ToString("0000"), File.ReadAllText("c:\FLINK_DATA\log\" & A & "_山田.txt", Sjis))
+                 Assert.Contains("注文番号：" & (n + 2).ToString("0000"), File.ReadAllText("c:\FLINK_DATA\log\" & YamadaTime & "_山田.txt", Sjis))
                  Assert.True(NewPdfs(pdfs, 2) >= 2)
              End Sub)
     End Sub
@@ -97,8 +97,8 @@ Public Class OrderHistoryTests
                  Assert.StartsWith("発注書", slip)
                  Assert.DoesNotContain("佐藤", File.ReadAllText("c:\FLINK_DATA\order.log", Sjis))
                  Assert.Contains("山田", File.ReadAllText("c:\FLINK_DATA\order.log", Sjis))
-                 Assert.False(Directory.Exists("c:\FLINK_DATA\" & B & "_佐藤---L_光沢"))
-                 Assert.False(File.Exists("c:\FLINK_DATA\log\" & B & "_佐藤.txt"))
+                 Assert.False(Directory.Exists("c:\FLINK_DATA\" & SatoTime & "_佐藤---L_光沢"))
+                 Assert.False(File.Exists("c:\FLINK_DATA\log\" & SatoTime & "_佐藤.txt"))
                  Assert.Equal(7, s.D11N1)
                  Assert.True(s.d11rd2)
              End Sub)
@@ -109,7 +109,7 @@ Public Class OrderHistoryTests
         Kept(Sub()
                  Dim n = File.ReadAllText(Lab("customer/orderno1.csv"))
                  File.WriteAllText(Lab("logs/orderlog_T1234on.ini"), "on" & vbCrLf)
-                 Directory.Delete("c:\FLINK_DATA\" & A & "_山田---六切_光沢", True)
+                 Directory.Delete("c:\FLINK_DATA\" & YamadaTime & "_山田---六切_光沢", True)
                  InDialog11(Sub(d)
                                 Ui.Answer(DialogResult.OK)
                                 d.Button1.PerformClick()
@@ -180,24 +180,24 @@ Public Class OrderHistoryTests
     ' 佐藤 (F-Link-Neo, two sizes) and 山田 (outsourced 六切, one large photo) are unsent; 鈴木 is
     ' in-house, 花子 a folder send from long ago, both placed before 10:00.
     Private Shared Sub Lay()
-        Dim c = Day.ToString("yyyy_MM_dd") & "_09_30_00"
-        Dim e = "2024_04_01_09_05_07"
-        Dim lines = {"未確定,佐藤,003:2L/光沢,未送信," & Day.AddSeconds(50707) & ",," & B & "_佐藤---2L_光沢,2,3,P",
-                     "未確定,佐藤,001:L/光沢,未送信," & Day.AddSeconds(50707) & ",," & B & "_佐藤---L_光沢,2,1,P",
-                     "未確定,山田,005:六切/光沢,未送信," & Day.AddSeconds(54620) & ",," & A & "_山田---六切_光沢,1,5,P",
-                     "未確定,鈴木,001:L/光沢,保存中," & Day.AddSeconds(34200) & ",," & c & "_鈴木---L_光沢,1,1,P",
-                     "12,FolderAll_花子,001:L/光沢 ,送信済,2024/04/01 9:05:07,," & e & "_FA_花子----FA_花子,3,1,P"}
+        Dim suzukiTime = Day.ToString("yyyy_MM_dd") & "_09_30_00"
+        Dim hanakoTime = "2024_04_01_09_05_07"
+        Dim lines = {"未確定,佐藤,003:2L/光沢,未送信," & Day.AddSeconds(50707) & ",," & SatoTime & "_佐藤---2L_光沢,2,3,P",
+                     "未確定,佐藤,001:L/光沢,未送信," & Day.AddSeconds(50707) & ",," & SatoTime & "_佐藤---L_光沢,2,1,P",
+                     "未確定,山田,005:六切/光沢,未送信," & Day.AddSeconds(54620) & ",," & YamadaTime & "_山田---六切_光沢,1,5,P",
+                     "未確定,鈴木,001:L/光沢,保存中," & Day.AddSeconds(34200) & ",," & suzukiTime & "_鈴木---L_光沢,1,1,P",
+                     "12,FolderAll_花子,001:L/光沢 ,送信済,2024/04/01 9:05:07,," & hanakoTime & "_FA_花子----FA_花子,3,1,P"}
         Directory.CreateDirectory("c:\FLINK_DATA\log")
         File.Delete("c:\FLINK_DATA\orderkanri.csv")
         File.WriteAllText("c:\FLINK_DATA\order.log", String.Join(vbCrLf, lines) & vbCrLf, Sjis)
-        For Each p In {B & "_佐藤---2L_光沢\c", B & "_佐藤---L_光沢\d", A & "_山田---六切_光沢\a", c & "_鈴木---L_光沢\e", e & "_FA_花子----FA_花子\f"}
+        For Each p In {SatoTime & "_佐藤---2L_光沢\c", SatoTime & "_佐藤---L_光沢\d", YamadaTime & "_山田---六切_光沢\a", suzukiTime & "_鈴木---L_光沢\e", hanakoTime & "_FA_花子----FA_花子\f"}
             Dim dcim = "c:\FLINK_DATA\" & p.Split("\"c)(0) & "\DCIM"
             Directory.CreateDirectory(dcim)
             Using b As New Bitmap(If(p.EndsWith("a"), 2600, 40), If(p.EndsWith("a"), 2500, 30))
                 b.Save(dcim & "\" & p.Split("\"c)(1) & ".jpg", Imaging.ImageFormat.Jpeg)
             End Using
         Next
-        For Each o In {B & "_佐藤", A & "_山田", c & "_鈴木", e & "_FA_花子"}
+        For Each o In {SatoTime & "_佐藤", YamadaTime & "_山田", suzukiTime & "_鈴木", hanakoTime & "_FA_花子"}
             Dim who = o.Substring(20)
             File.WriteAllText("c:\FLINK_DATA\log\" & o & "_order2.log", "未確定," & who & ",写真,1" & vbCrLf, Sjis)
             File.WriteAllText("c:\FLINK_DATA\log\" & o & ".txt", "発注書" & vbCrLf & "注文番号：未確定" & vbCrLf & "お客様：" & who & " 様" & vbCrLf & "∴", Sjis)
