@@ -191,8 +191,7 @@ Module Module1
             Dim enc As System.Drawing.Imaging.Encoder = System.Drawing.Imaging.Encoder.Transformation
             Dim ep As EncoderParameter
             Dim eps As EncoderParameters = New EncoderParameters(1)
-            ' 15 is EncoderValue.TransformRotate270.
-            ep = New EncoderParameter(enc, Fix(15))
+            ep = New EncoderParameter(enc, CLng(EncoderValue.TransformRotate270))
             eps.Param(0) = ep
             '画像を保存する
             inImg.Save(savedir, ie, eps)
@@ -260,8 +259,7 @@ Module Module1
             Dim srcstream As System.IO.Stream = System.IO.File.OpenRead(imagefile1)
             Dim src As Image = System.Drawing.Image.FromStream(srcstream, False, False)
             Dim mg As Double = 164 / src.Width
-            Dim i = src.GetThumbnailImage(CInt(164), CInt(src.Height * mg), New Image.GetThumbnailImageAbort(AddressOf dummy), IntPtr.Zero)
-            iviewimage(j) = i
+            iviewimage(j) = src.GetThumbnailImage(164, CInt(src.Height * mg), New Image.GetThumbnailImageAbort(AddressOf dummy), IntPtr.Zero)
             src.Dispose()
             srcstream.Close()
         End Sub
@@ -271,8 +269,7 @@ Module Module1
         ''' </summary>
         Public Shared Sub main2(j As Integer, orig As Image)
             Dim mg As Double = 164 / orig.Width
-            Dim i As Image = CreateThumnail2(orig, CInt(164), CInt(orig.Height * mg), InterpolationMode.Low)
-            iviewimage(j) = i
+            iviewimage(j) = CreateThumnail2(orig, 164, CInt(orig.Height * mg), InterpolationMode.Low)
         End Sub
         ''' <summary>
         ''' Scales the image so its longer side is chousei pixels; 3000 x 2000 at 200 becomes 200 x
@@ -292,8 +289,7 @@ retry:
             Else
                 mg = chousei / hd.Height
             End If
-            Dim i As Image = CreateThumnail2(hd, CInt(hd.Width * mg), CInt(hd.Height * mg), InterpolationMode.Low)
-            iviewimage(j) = i
+            iviewimage(j) = CreateThumnail2(hd, CInt(hd.Width * mg), CInt(hd.Height * mg), InterpolationMode.Low)
             hd.Dispose()
             hdstream.Close()
             GoTo 1000
@@ -414,8 +410,8 @@ err:
             ' not from ww and hu2.
             yy0 = (127 - hu2) / 2
             xx0 = (165 - ww) / 2
-            xx1 = 165 - (xx0 * 2) - 0
-            yy1 = 127 - (yy0 * 2) - 0
+            xx1 = 165 - (xx0 * 2)
+            yy1 = 127 - (yy0 * 2)
             Dim aa1 As Double
             Dim bb1 As Double
             ' Only one of ww2 and wh2 is set in the branch taken; the other stays 0, so its ratio
