@@ -22,7 +22,7 @@ Friend Class Form23
         RichTextBox1.Text = Dialog18.RichTextBox1.Text
     End Sub
 
-    Private Sub Dialog20_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form23_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         RichTextBox1.Text = "連絡事項："
         Me.TopLevel = True
         TextBox1.Text = ""
@@ -104,7 +104,7 @@ Friend Class Form23
                 ' uses indexes from 1, while kkeik, tateyoko and racio use indexes from 0. That is
                 ' why NsizeA is read at shokisize + 1 elsewhere.
                 If UBound(NsizeA, 2) < sizeA Then
-                    ReDim Preserve NsizeA(8 - 1, sizeA)
+                    ReDim Preserve NsizeA(7, sizeA)
                     ReDim Preserve kkeik(sizeA - 1)
                 End If
                 NsizeA(0, sizeA) = tank4(5, okyaku) 'サイズ
@@ -126,7 +126,7 @@ Friend Class Form23
             If tank4(8, okyaku) <> "" AndAlso tank4(8, okyaku).ToLower = "true" Then
                 sizeB = sizeB + 1
                 If UBound(NsizeB, 2) < sizeB Then
-                    ReDim Preserve NsizeB(3 - 1, sizeB)
+                    ReDim Preserve NsizeB(2, sizeB)
                 End If
                 NsizeB(0, sizeB) = tank4(2, okyaku)
                 NsizeB(1, sizeB) = tank4(3, okyaku)
@@ -135,7 +135,7 @@ Friend Class Form23
             If tank4(9, okyaku) <> "" AndAlso tank4(9, okyaku).ToLower = "true" Then
                 sizeC = sizeC + 1
                 If UBound(NsizeC, 2) < sizeC Then
-                    ReDim Preserve NsizeC(3 - 1, sizeC)
+                    ReDim Preserve NsizeC(2, sizeC)
                 End If
                 NsizeC(0, sizeC) = tank4(2, okyaku)
                 NsizeC(1, sizeC) = tank4(3, okyaku)
@@ -147,9 +147,9 @@ Friend Class Form23
         If shokisize = -1 Then shokisize = 0
         Button3.Text = "サイズ/面種 ＝ " & NsizeA(0, shokisize + 1) & "/" & NsizeA(1, shokisize + 1)
 
-        ReDim tateyoko(2 - 1, sizeA - 1)
+        ReDim tateyoko(1, sizeA - 1)
         For n As Integer = 1 To sizeA
-            For j As Integer = 0 To 2 - 1
+            For j As Integer = 0 To 1
 
                 tateyoko(j, n - 1) = NsizeA(3 + j, n)
                 i = i + 1
@@ -184,7 +184,7 @@ Friend Class Form23
             If tank4(0, okyaku) <> "" AndAlso tank4(3, okyaku).ToLower = "true" Then
                 sizeA = sizeA + 1
                 If UBound(NsizeA, 2) < sizeA Then
-                    ReDim Preserve NsizeA(8 - 1, sizeA)
+                    ReDim Preserve NsizeA(7, sizeA)
                     ReDim Preserve kkeik(sizeA - 1)
                 End If
                 NsizeA(0, sizeA) = tank4(5, okyaku) 'サイズ
@@ -206,7 +206,7 @@ Friend Class Form23
             If tank4(8, okyaku) <> "" AndAlso tank4(8, okyaku).ToLower = "true" Then
                 sizeB = sizeB + 1
                 If UBound(NsizeB, 2) < sizeB Then
-                    ReDim Preserve NsizeB(3 - 1, sizeB)
+                    ReDim Preserve NsizeB(2, sizeB)
                 End If
                 NsizeB(0, sizeB) = tank4(2, okyaku)
                 NsizeB(1, sizeB) = tank4(3, okyaku)
@@ -215,7 +215,7 @@ Friend Class Form23
             If tank4(9, okyaku) <> "" AndAlso tank4(9, okyaku).ToLower = "true" Then
                 sizeC = sizeC + 1
                 If UBound(NsizeC, 2) < sizeC Then
-                    ReDim Preserve NsizeC(3 - 1, sizeC)
+                    ReDim Preserve NsizeC(2, sizeC)
                 End If
                 NsizeC(0, sizeC) = tank4(2, okyaku)
                 NsizeC(1, sizeC) = tank4(3, okyaku)
@@ -226,9 +226,9 @@ Friend Class Form23
 
         If shokisize = -1 Then shokisize = 0
 
-        ReDim tateyoko(2 - 1, sizeA - 1)
+        ReDim tateyoko(1, sizeA - 1)
         For n As Integer = 1 To sizeA
-            For j As Integer = 0 To 2 - 1
+            For j As Integer = 0 To 1
 
                 tateyoko(j, n - 1) = NsizeA(3 + j, n)
                 i = i + 1
@@ -333,14 +333,14 @@ Friend Class Form23
         Dim kyou As Integer
         Dim gmei As String
         Dim filestr As String
-        For Each foldername As String In System.IO.Directory.GetFiles(folderParent, "*.*",
+        For Each fpath As String In System.IO.Directory.GetFiles(folderParent, "*.*",
 System.IO.SearchOption.TopDirectoryOnly)
-            fi = New System.IO.FileInfo(foldername)
+            fi = New System.IO.FileInfo(fpath)
             atarashiname = fi.Extension.ToLower
             If atarashiname = ".jpg" Or atarashiname = ".jpeg" Or atarashiname = ".bmp" Or atarashiname = ".tif" Or atarashiname = ".psd" Or atarashiname = ".raw" Then atai = atai + 1
         Next
 
-        Dim msgResult As DialogResult = MessageBox.Show("現像所へ転送してもよろしいですか？" + Chr(13) + Chr(10) + Chr(13) + Chr(10) + "画像総数 ＝ " + atai.ToString + " 個", "転送確認", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
+        Dim msgResult As DialogResult = MessageBox.Show("現像所へ転送してもよろしいですか？" + vbCrLf + vbCrLf + "画像総数 ＝ " + atai.ToString + " 個", "転送確認", MessageBoxButtons.OKCancel, MessageBoxIcon.Question)
 
         If msgResult = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
@@ -478,17 +478,17 @@ orderjump2:
         ' The count is taken again after the order number is reserved. It is the progress
         ' denominator and the quantity printed on the slip. It counts the files in the folder, not
         ' the files sent successfully.
-        For Each foldername As String In System.IO.Directory.GetFiles(folderParent, "*.*",
+        For Each fpath As String In System.IO.Directory.GetFiles(folderParent, "*.*",
 System.IO.SearchOption.TopDirectoryOnly)
-            fi = New System.IO.FileInfo(foldername)
+            fi = New System.IO.FileInfo(fpath)
             atarashiname = fi.Extension.ToLower
             If atarashiname = ".jpg" Or atarashiname = ".jpeg" Or atarashiname = ".bmp" Or atarashiname = ".tif" Or atarashiname = ".psd" Or atarashiname = ".raw" Then atai2 = atai2 + 1
         Next
 
         atai = 0
-        For Each foldername As String In System.IO.Directory.GetFiles(folderParent, "*.*",
+        For Each fpath As String In System.IO.Directory.GetFiles(folderParent, "*.*",
 System.IO.SearchOption.TopDirectoryOnly)
-            fi = New System.IO.FileInfo(foldername)
+            fi = New System.IO.FileInfo(fpath)
             atarashiname = fi.Extension.ToLower
             If atarashiname = ".jpg" Or atarashiname = ".jpeg" Or atarashiname = ".bmp" Or atarashiname = ".tif" Or atarashiname = ".psd" Or atarashiname = ".raw" Then
                 filepath = fi.Name
@@ -518,7 +518,7 @@ jumpne4:
                     ' Remote name is "<timestamp>_<size>_<paper>_<original name>", so every image
                     ' of one order shares the timestamp prefix.
                     My.Computer.Network.UploadFile(
-                       foldername,
+                       fpath,
                         serverftp2 + tempoID + tempoPASS + "/" + hacchuid + "_" + NsizeA(0, shokisize + 1) + "_" + NsizeA(1, shokisize + 1) + "_" + filepath, serverftp3, serverftp4, False, netspeed, CType(-1, FileIO.UICancelOption))
                 Catch ex As Exception
                     kaisu = kaisu + 1
@@ -873,11 +873,11 @@ jumpne2:
         sr = New System.IO.StreamWriter(d9t5 + "\" + "order.log", True, System.Text.Encoding.GetEncoding("Shift_JIS"))
 
         '発注書書き込み
-        pcselect = Chr(13) + Chr(10) + orderno.ToString + "," _
+        pcselect = vbCrLf + orderno.ToString + "," _
              + "FolderAll_" + enctit + "," _
             + Val(NsizeA(6, shokisize + 1)).ToString("000") + ":" + NsizeA(0, shokisize + 1) + "/" + NsizeA(1, shokisize + 1) + " ,送信済," + CStr(nowtime) + "," _
             + "," + datest + "----FA_" + enctit + "," + "3" + "," + NsizeA(6, shokisize + 1) + "," + NsizeA(7, shokisize + 1)
-        sr.WriteLine(Chr(13) + Chr(10) + pcselect)
+        sr.WriteLine(vbCrLf + pcselect)
         ' ファイルを閉じる
         sr.Close()
 
