@@ -314,7 +314,6 @@ Public Class Dialog20
         Dim lognoshorui As String = ""
         Dim lognoname As String = ""
         Dim searchOpt As System.IO.SearchOption
-        searchOpt = New System.IO.SearchOption()
         tenmei1 = My.Settings.tenmei1
         tentantou1 = My.Settings.tantousha1
         tendenwa1 = My.Settings.denwabangou1

@@ -84,7 +84,7 @@ Friend Class Form2
                     Dim ParsesText1 As New Microsoft.VisualBasic.FileIO.TextFieldParser(mmojo & "\order.log", System.Text.Encoding.GetEncoding("Shift_JIS"))
 
                     ParsesText1.TextFieldType = Microsoft.VisualBasic.FileIO.FieldType.Delimited
-                    ParsesText1.SetDelimiters(",") 'Set delimiter to,
+                    ParsesText1.SetDelimiters(",")
                     Dim wdata As Integer = 0
                     Try
                         While Not ParsesText1.EndOfData
@@ -169,7 +169,7 @@ Friend Class Form2
             Dim ParsesText1 As New Microsoft.VisualBasic.FileIO.TextFieldParser(strDrive & "\flinkneo\waribiki.ini", System.Text.Encoding.GetEncoding("Shift_JIS"))
 
             ParsesText1.TextFieldType = Microsoft.VisualBasic.FileIO.FieldType.Delimited
-            ParsesText1.SetDelimiters(",") 'Set delimiter to,
+            ParsesText1.SetDelimiters(",")
 
             mojiretu = ParsesText1.ReadFields() '一行読み込みmojiretu(0)・・・
             ' A string is converted to Boolean here, so a field other than True, False or a number
@@ -209,7 +209,7 @@ Friend Class Form2
         If IO.File.Exists(strDrive & "\flinkneo\tenpojoho.ini") Then
             Dim ParsesText1 As New Microsoft.VisualBasic.FileIO.TextFieldParser(strDrive & "\flinkneo\tenpojoho.ini", System.Text.Encoding.GetEncoding("Shift_JIS"))
             ParsesText1.TextFieldType = Microsoft.VisualBasic.FileIO.FieldType.Delimited
-            ParsesText1.SetDelimiters(",") 'Set delimiter to,
+            ParsesText1.SetDelimiters(",")
             str = ParsesText1.ReadFields() '一行読み込みmojiretu(0)・・・
             ParsesText1.Dispose()
         Else
