@@ -2247,6 +2247,10 @@ owari:
             Form1.Button68.Enabled = True
             Form1.Button69.Enabled = True
             Form1.Button70.Enabled = True
+            ' Under Mono without a window manager, the screen was shown while the control it
+            ' remembers (もどる after a もどる) or, with d9ch3, every button was disabled, so no
+            ' control took the keyboard focus; it is given now that they are enabled again.
+            Form1.Focus()
         End Sub
         ''' <summary>
         ''' Clears all ten panels. The picture boxes only drop their references; the thumbnails stay
